@@ -1,0 +1,87 @@
+Imports System.Windows.Forms
+Imports NPlot
+
+
+''' <summary>
+''' Dialog for editing one trend line's prices; the caption given to the constructor picks Trend1 or
+''' Trend2.
+''' </summary>
+Public Class Tweak
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+    ''' <summary>
+    ''' The form disposes itself on close, so each instance can be shown only once.
+    ''' </summary>
+    Private Sub Tweak_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.Dispose()
+    End Sub
+    Private Sub Tweak_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+
+            ' Only the caption "Trend1" selects Trend1; any other caption edits Trend2.
+            If Me.Text = "Tweak Trend1" Then
+                ' Point 0 is the start and point 1 the end; for example 1.234567 at 4 decimal
+                ' places shows as 1.2346.
+                txtStartPrice.Text = Math.Round(Trend1.TrendLine.DataSource(0), ChartSetting.DecimalPlaces)
+                txtEndPrice.Text = Math.Round(Trend1.TrendLine.DataSource(1), ChartSetting.DecimalPlaces)
+                ' A zero projection price disables the box, and btnOk_Click then leaves ProjPrice
+                ' unchanged.
+                If Trend1.ProjPrice = 0 Then
+                    txtProjPrice.Enabled = False
+                Else
+                    txtProjPrice.Text = Trend1.ProjPrice
+                End If
+            Else
+                txtStartPrice.Text = Math.Round(Trend2.TrendLine.DataSource(0), ChartSetting.DecimalPlaces)
+                txtEndPrice.Text = Math.Round(Trend2.TrendLine.DataSource(1), ChartSetting.DecimalPlaces)
+                If Trend2.ProjPrice = 0 Then
+                    txtProjPrice.Enabled = False
+                Else
+                    txtProjPrice.Text = Trend2.ProjPrice
+                End If
+            End If
+            ' Select the whole start price so typing replaces it.
+            With txtStartPrice
+                .SelectionStart = 0
+                .SelectionLength = Me.txtStartPrice.TextLength
+                .Focus()
+            End With
+        Catch ex As Exception
+            ReportError("Tweak_Load ", ex)
+        End Try
+    End Sub
+
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        Try
+            If Me.Text = "Tweak Trend1" Then
+                ' Text converts on assignment; non-numeric input throws, the error is reported,
+                ' the dialog stays open, and any earlier assignment stays applied.
+                Trend1.StartingPrice = txtStartPrice.Text
+                Trend1.EndingPrice = txtEndPrice.Text
+                If txtProjPrice.Enabled Then
+                    Trend1.ProjPrice = txtProjPrice.Text
+                End If
+            Else
+                Trend2.StartingPrice = txtStartPrice.Text
+                Trend2.EndingPrice = txtEndPrice.Text
+                If txtProjPrice.Enabled Then
+                    Trend2.ProjPrice = txtProjPrice.Text
+                End If
+            End If
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.Close()
+
+        Catch ex As Exception
+            ReportError("btnOk_Click ", ex)
+        End Try
+    End Sub
+
+    Sub New(ByVal Caption As String)
+        InitializeComponent()
+        Me.Text = "Tweak " & Caption
+
+    End Sub
+End Class
