@@ -17,6 +17,7 @@ Public Class ChartDetail
     Public ClusterLocations(0) As Double
 
     Public Sub New(ByVal isFX As Boolean)
+        FX = isFX
     End Sub
 
 End Class
