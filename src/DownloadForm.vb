@@ -185,8 +185,8 @@ Public Class DownloadForm
 
             sDesc = GetDurationDesc(CStr(Duration), dEndDate)
 
-            Dim sDay As String = Format(Day(dEndDate), "00")
-            Dim dayNow As String = Format(Day(Now), "00")
+            Dim sDay As String = Format(DateAndTime.Day(dEndDate), "00")
+            Dim dayNow As String = Format(DateAndTime.Day(Now), "00")
 
             ' Both month fields are sent one lower than the calendar month, so an end date in
             ' March gives "02". The start day is always 1 and the day fields are not shifted, so

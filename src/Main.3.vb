@@ -220,7 +220,7 @@ Partial Public Class Main
 
                 ' Draw main series chart
                 Select Case ChartSetting.Style
-                    Case ChartStyle.MountainPoints, ChartStyle.Mountain
+                    Case ChartStyle.PricePoints, ChartStyle.Line
                         Last = New LinePlot
                         Last.Pen.Color = ChartSetting.MainLineColor
                         Last.DataSource = New Double() {PrevPoint, DayBef}
@@ -234,10 +234,10 @@ Partial Public Class Main
                         End If
                         Last = Nothing
 
-                    Case ChartStyle.PricePoints
+                    Case ChartStyle.JustPricePoints
                         If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(MyMarker)
 
-                    Case ChartStyle.CandlePlot
+                    Case ChartStyle.CandleSticks
 
                         Dim cSeries As New CandlePlot
                         barwidth = (Surface.Width / TradeCount) / 1.5

@@ -230,7 +230,7 @@ Partial Public Class Main
 
                 Select Case ChartSetting.Style
 
-                    Case ChartStyle.LinePoints, ChartStyle.PricePoints
+                    Case ChartStyle.Line, ChartStyle.PricePoints
                         Dim MainLine As New LinePlot
 
                         MainLine.Pen.Color = ChartSetting.MainLineColor
@@ -254,11 +254,11 @@ Partial Public Class Main
 
                         MainLine = Nothing
 
-                    Case ChartStyle.Points
+                    Case ChartStyle.JustPricePoints
 
                         If tdate >= thisChart.curTicker.StartDate Then Surface.Add(ClosePoint)
 
-                    Case ChartStyle.Candles
+                    Case ChartStyle.CandleSticks
                         Dim mycandle As New CandlePlot
 
                         ' Candle width is the surface width shared among the bars, e.g. 800 pixels

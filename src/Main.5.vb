@@ -132,7 +132,7 @@ Partial Public Class Main
                 PointPlot.DataSource = {tmp}
                 PointPlot.AbscissaData = {xDate.ToBinary}
                 Select Case ChartSetting.Style
-                    Case ChartStyle.PriceLine, ChartStyle.PricePoints
+                    Case ChartStyle.Line, ChartStyle.PricePoints
                         Dim zigzag As New LinePlot
 
                         zigzag.Pen.Color = ChartSetting.MainLineColor
@@ -152,9 +152,9 @@ Partial Public Class Main
                             zigzag.Pen.Width = 2
                         End If
                         zigzag = Nothing
-                    Case ChartStyle.History
+                    Case ChartStyle.JustPricePoints
                         If xDate >= thisChart.curTicker.StartDate Then Surface.Add(PointPlot)
-                    Case ChartStyle.CandleStick
+                    Case ChartStyle.CandleSticks
                         Dim candleData As New NPlot.CandlePlot
                         ' For example, 600 pixels, 200 bars and a factor of 1.5 give 2. The width
                         ' is floored at 0.6.

@@ -89,7 +89,7 @@ Partial Public Class Main
                     ' drew them.
                     Trend1.ArcsDrawn = False
                     If ChartSetting.Trend1DrawArcs Then
-                        g = Me.CreateGraphics
+                        g = Surface.CreateGraphics
                         g.CompositingQuality = CompositingQuality.HighQuality
                         g.SmoothingMode = SmoothingMode.HighQuality
                         ' Eight circles around the click: the first radius is the first value of

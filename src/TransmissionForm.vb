@@ -19,7 +19,7 @@ Public Class TransmissionForm
         Try
             Select Case Transmission
 
-                Case TransmissionType.ErrorName, TransmissionType.FeedbackQuestions
+                Case TransmissionType.UserLogin, TransmissionType.FeedbackQuestions
                     If (Transmission = TransmissionType.FeedbackQuestions) Then
                         Me.lblMsg.Text = "Sending your Feedback .."
                     Else

@@ -9,7 +9,7 @@ Imports NPlot
 Public Class Tweak
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
     ''' <summary>
@@ -71,7 +71,7 @@ Public Class Tweak
                     Trend2.ProjPrice = txtProjPrice.Text
                 End If
             End If
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
 
         Catch ex As Exception
