@@ -73,7 +73,14 @@ Namespace SystemFXDataSetTableAdapters
             End Using
         End Sub
 
+        ''' <summary>New rows are numbered down from -1 until the database gives them their key.</summary>
+        Private Sub NumberNewRows(ByVal dataTable As DataTable)
+            dataTable.Columns(keyColumn).AutoIncrementStep = -1
+            dataTable.Columns(keyColumn).AutoIncrementSeed = -1
+        End Sub
+
         Protected Function FillTable(ByVal dataTable As DataTable) As Integer
+            NumberNewRows(dataTable)
             If ClearBeforeFill Then dataTable.Clear()
             Using connection As SqliteConnection = OpenConnection()
                 Return NewAdapter(connection).Fill(dataTable)
@@ -81,6 +88,7 @@ Namespace SystemFXDataSetTableAdapters
         End Function
 
         Protected Function UpdateTable(ByVal dataTable As DataTable) As Integer
+            NumberNewRows(dataTable)
             Using connection As SqliteConnection = OpenConnection()
                 Return NewAdapter(connection).Update(dataTable)
             End Using
