@@ -29,7 +29,7 @@ Namespace SystemFXDataSetTableAdapters
         End Property
 
         ''' <summary>Opens the database, creating it from the schema SystemFX.sql when the file is not there yet.</summary>
-        Friend Shared Function OpenConnection() As SqliteConnection
+        Private Shared Function OpenConnection() As SqliteConnection
             Dim connection As New SqliteConnection(My.Settings.SystemFXConnectionString)
             Dim isNew As Boolean = Not File.Exists(DatabaseFile(connection.ConnectionString))
             connection.Open()
@@ -79,7 +79,8 @@ Namespace SystemFXDataSetTableAdapters
             dataTable.Columns(keyColumn).AutoIncrementSeed = -1
         End Sub
 
-        Protected Function FillTable(ByVal dataTable As DataTable) As Integer
+        ''' <summary>Fills the adapter's table with the rows of the database.</summary>
+        Public Function Fill(ByVal dataTable As DataTable) As Integer
             NumberNewRows(dataTable)
             If ClearBeforeFill Then dataTable.Clear()
             Using connection As SqliteConnection = OpenConnection()
@@ -87,7 +88,8 @@ Namespace SystemFXDataSetTableAdapters
             End Using
         End Function
 
-        Protected Function UpdateTable(ByVal dataTable As DataTable) As Integer
+        ''' <summary>Saves the changes of the adapter's table.</summary>
+        Public Function Update(ByVal dataTable As DataTable) As Integer
             NumberNewRows(dataTable)
             Using connection As SqliteConnection = OpenConnection()
                 Return NewAdapter(connection).Update(dataTable)
@@ -96,7 +98,7 @@ Namespace SystemFXDataSetTableAdapters
 
         ''' <summary>Saves the changes of this adapter's table in the dataset.</summary>
         Public Function Update(ByVal dataSet As SystemFXDataSet) As Integer
-            Return UpdateTable(dataSet.Tables(tableName))
+            Return Update(dataSet.Tables(tableName))
         End Function
     End Class
 
@@ -106,14 +108,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("Tickers", "RecID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.TickersDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.TickersDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class HistoryTableAdapter
@@ -122,14 +116,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("History", "ID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.HistoryDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.HistoryDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class FXHistoryTableAdapter
@@ -138,14 +124,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("FXHistory", "ID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.FXHistoryDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.FXHistoryDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class SettingsTableAdapter
@@ -154,14 +132,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("Settings", "RecID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.SettingsDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.SettingsDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class SysSetupTableAdapter
@@ -170,14 +140,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("SysSetup", "ID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.SysSetupDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.SysSetupDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class DrawingSettingsTableAdapter
@@ -186,14 +148,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("DrawingSettings", "RecID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.DrawingSettingsDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.DrawingSettingsDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
     Public Class SavedSettingsTableAdapter
@@ -202,14 +156,6 @@ Namespace SystemFXDataSetTableAdapters
         Public Sub New()
             MyBase.New("SavedSettings", "RecID")
         End Sub
-
-        Public Overridable Function Fill(ByVal dataTable As SystemFXDataSet.SavedSettingsDataTable) As Integer
-            Return FillTable(dataTable)
-        End Function
-
-        Public Overloads Function Update(ByVal dataTable As SystemFXDataSet.SavedSettingsDataTable) As Integer
-            Return UpdateTable(dataTable)
-        End Function
     End Class
 
 End Namespace
