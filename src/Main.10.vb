@@ -23,24 +23,22 @@ Partial Public Class Main
 
             ' The newest bar is the file's first row.
             Dim newest As DataRow = dtemp.Rows(0)
-            With TickersBindingSource
-                .AddNew()
-                .Current("Symbol") = thisChart.curTicker.Symbol
-                .Current("Desc") = thisChart.curTicker.Symbol & " FX"
-                .Current("Range") = aDuration.Unknown
-                .Current("Period") = aPeriod.Daily
-                .Current("LastTrade") = FileValue(newest, ChartSetting.CloseCol)
-                .Current("LastTradeDate") = Format(CDate(newest(ChartSetting.DateCol)), DateFormat)
-                .Current("LastTradeTime") = IIf(ChartSetting.TimeCol = "", "", newest(ChartSetting.TimeCol) & "")
-                .Current("LastOpen") = FileValue(newest, ChartSetting.OpenCol)
-                .Current("LastHigh") = FileValue(newest, ChartSetting.HighCol)
-                .Current("LastLow") = FileValue(newest, ChartSetting.LowCol)
-                .Current("Change") = .Current("LastTrade") - .Current("LastOpen")
-                .Current("LastVolume") = 0
-                .EndEdit()
-            End With
+            Dim ticker As DataRowView = TickersBindingSource.AddNew()
+            ticker("Symbol") = thisChart.curTicker.Symbol
+            ticker("Desc") = thisChart.curTicker.Symbol & " FX"
+            ticker("Range") = aDuration.Unknown
+            ticker("Period") = aPeriod.Daily
+            ticker("LastTrade") = FileValue(newest, ChartSetting.CloseCol)
+            ticker("LastTradeDate") = Format(CDate(newest(ChartSetting.DateCol)), DateFormat)
+            ticker("LastTradeTime") = IIf(ChartSetting.TimeCol = "", "", newest(ChartSetting.TimeCol) & "")
+            ticker("LastOpen") = FileValue(newest, ChartSetting.OpenCol)
+            ticker("LastHigh") = FileValue(newest, ChartSetting.HighCol)
+            ticker("LastLow") = FileValue(newest, ChartSetting.LowCol)
+            ticker("Change") = ticker("LastTrade") - ticker("LastOpen")
+            ticker("LastVolume") = 0
+            ticker.EndEdit()
             Me.TickersTableAdapter.Update(Me.SystemFXDataSet.Tickers)
-            Dim tickerID As Integer = TickersBindingSource.Current("RecID")
+            Dim tickerID As Integer = ticker("RecID")
             For Each row As DataRow In dtemp.Rows
                 Me.SystemFXDataSet.FXHistory.AddFXHistoryRow(tickerID, row(ChartSetting.DateCol) & "", _
                     IIf(ChartSetting.TimeCol = "", "", row(ChartSetting.TimeCol) & ""), _

@@ -14,8 +14,7 @@ Partial Public Class Main
             CreateInitialSettings()
             ' A new database receives the initial settings; after that they are read from it.
             If SettingsBindingSource.Count = 0 Then
-                SettingsBindingSource.AddNew()
-                WriteSettings(SettingsBindingSource.Current)
+                WriteSettings(SettingsBindingSource.AddNew())
                 SettingsBindingSource.EndEdit()
                 Me.SettingsTableAdapter.Update(Me.SystemFXDataSet.Settings)
             End If

@@ -123,19 +123,19 @@ Public Class ChartTests
         Program.Start()
         Dim before As Integer = Ui(Function() ChartSetting.MA1.MaxPeriods)
         Program.WithDialog(Sub() MainForm.TSChartSettings.PerformClick(), "Chart Settings",
-                           Sub(dialog)
-                               Dim row As DataRowView = CType(CType(dialog, SettingsDialog).PropertyGrid1.SelectedObject, DataRowView)
-                               row("MA1") = before + 5
-                               Program.Click(dialog, "OK")
-                           End Sub)
+                           Sub(dialog) Ui(Sub()
+                                                  Dim row As DataRowView = CType(CType(dialog, SettingsDialog).PropertyGrid1.SelectedObject, DataRowView)
+                                                  row("MA1") = before + 5
+                                                  Program.Click(dialog, "OK")
+                                              End Sub))
         Assert.Equal(before + 5, Ui(Function() ChartSetting.MA1.MaxPeriods))
         Program.Restart()
         Assert.Equal(before + 5, Ui(Function() ChartSetting.MA1.MaxPeriods))
         Program.WithDialog(Sub() MainForm.TSChartSettings.PerformClick(), "Chart Settings",
-                           Sub(dialog)
-                               CType(CType(dialog, SettingsDialog).PropertyGrid1.SelectedObject, DataRowView)("MA1") = before
-                               Program.Click(dialog, "Cancel")
-                           End Sub)
+                           Sub(dialog) Ui(Sub()
+                                                  CType(CType(dialog, SettingsDialog).PropertyGrid1.SelectedObject, DataRowView)("MA1") = before
+                                                  Program.Click(dialog, "Cancel")
+                                              End Sub))
         Assert.Equal(before + 5, Ui(Function() ChartSetting.MA1.MaxPeriods))
     End Sub
 

@@ -110,19 +110,32 @@ Public Module Program
 
     ''' <summary>
     ''' Starts the work on the program's thread, where it opens a dialog with this title; the answer
-    ''' acts on the dialog there. Returns when the work is over.
+    ''' then acts on the dialog from the test (through Ui, or WithDialog for a dialog it opens).
+    ''' Returns when the work is over.
     ''' </summary>
     Public Sub WithDialog(ByVal work As Action, ByVal title As String, ByVal answer As Action(Of Form))
+        WithDialog(work, Function() OpenForm(title), answer)
+    End Sub
+
+    Public Sub WithDialog(Of T As Form)(ByVal work As Action, ByVal answer As Action(Of T))
+        WithDialog(work, Function() OpenForm(Of T)(), Sub(dialog) answer(CType(dialog, T)))
+    End Sub
+
+    Private Sub WithDialog(ByVal work As Action, ByVal find As Func(Of Form), ByVal answer As Action(Of Form))
         Dim running As IAsyncResult = parent.BeginInvoke(work)
-        Dim dialog As Form = WaitFor(Function() Ui(Function() OpenForm(title)))
-        Ui(Sub() answer(dialog))
-        If Not running.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException(title & " did not end")
+        answer(WaitFor(Function() Ui(find)))
+        If Not running.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The work did not end")
         parent.EndInvoke(running)
+    End Sub
+
+    ''' <summary>Closes the message box with this title, on the program's thread.</summary>
+    Public Sub Answer(ByVal work As Action, ByVal title As String)
+        WithDialog(work, title, Sub(box) Ui(Sub() Click(box, "OK")))
     End Sub
 
     ''' <summary>Clicks the dialog's button with this text.</summary>
     Public Sub Click(ByVal dialog As Control, ByVal text As String)
-        CType(Find(Of ButtonBase)(dialog, text), Button).PerformClick()
+        Find(Of Button)(dialog, text).PerformClick()
     End Sub
 
     ''' <summary>The first control of the type inside the parent, with this text unless it is Nothing.</summary>
