@@ -102,8 +102,10 @@ Public Module Program
         parent.Invoke(work)
     End Sub
 
+    ''' <summary>The program's Main, on the program's thread (elsewhere it would be another Main).</summary>
     Public ReadOnly Property MainForm() As Main
         Get
+            If Thread.CurrentThread IsNot programThread Then Throw New InvalidOperationException("Main is used on the program's thread, through Ui")
             Return Global.SystemFibonacciFX.My.MyProject.Forms.Main
         End Get
     End Property
