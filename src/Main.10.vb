@@ -64,8 +64,9 @@ Partial Public Class Main
     End Function
 
     ''' <summary>
-    ''' Puts the current ticker's FX bars into thisChart.FXTrades in date order from index 1; for the
-    ''' hourly chart only the bars of the dragged date range, which becomes the chart's range.
+    ''' Puts the current ticker's FX bars into thisChart.FXTrades in date order from index 1, and the
+    ''' chart's start after the first two months; for the hourly chart only the bars of the dragged
+    ''' date range, which becomes the chart's range.
     ''' </summary>
     Private Sub FillFXArray()
         Dim hourly As Boolean = thisChart.curTicker.Period = aPeriod.Hourly
@@ -95,6 +96,9 @@ Partial Public Class Main
         If hourly Then
             thisChart.curTicker.StartDate = DateRangeStart
             thisChart.curTicker.EndDate = DateRangeEnd
+        ElseIf bars.Count > 0 Then
+            ' As ReadChartData has it: the first two months only lead up to the chart.
+            thisChart.curTicker.StartDate = DateAdd(DateInterval.Month, 2, bars(0).TradeDate.Date)
         End If
     End Sub
 

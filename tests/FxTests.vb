@@ -24,11 +24,7 @@ Public Class FxTests
 
     ''' <summary>Imports the file through the Import button and its file dialog.</summary>
     Private Sub Import(ByVal fileName As String)
-        Program.WithDialog(Sub() MainForm.TSBtnImport.PerformClick(), "Open",
-                           Sub(dialog) Ui(Sub()
-                                              dialog.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = fileName
-                                              Program.Click(dialog, "Open")
-                                          End Sub))
+        Program.ChooseFile(Sub() MainForm.TSBtnImport.PerformClick(), "Open", "Open", fileName)
     End Sub
 
     Private Sub UsePivotColumns(ByVal use As Boolean)

@@ -135,6 +135,14 @@ Public Module Program
         WithDialog(work, title, Sub(box) Ui(Sub() Click(box, "OK")))
     End Sub
 
+    ''' <summary>Gives the file dialog with this title a path, and clicks its button.</summary>
+    Public Sub ChooseFile(ByVal work As Action, ByVal title As String, ByVal button As String, ByVal path As String)
+        WithDialog(work, title, Sub(dialog) Ui(Sub()
+                                                   dialog.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = path
+                                                   Click(dialog, button)
+                                               End Sub))
+    End Sub
+
     ''' <summary>Clicks the dialog's button with this text.</summary>
     Public Sub Click(ByVal dialog As Control, ByVal text As String)
         Find(Of Button)(dialog, text).PerformClick()
