@@ -365,21 +365,14 @@ Partial Public Class Main
         FibLabels(Trend2)(second).BackColor = Color.Yellow
     End Sub
 
-    Private Sub TSClearTrend1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClearTrend1.Click
-        ClearFibs(Trend1)
-        Trend1.Drawn = True
-        thisChart.FirstTrend = New Trendline
-        TSClearTrend1.Visible = False
-        TweakTrend1ToolStripMenuItem.Enabled = False
-        Surface.Refresh()
-    End Sub
-
-    Private Sub TSClearTrend2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClearTrend2.Click
-        ClearFibs(Trend2)
-        Trend2.Drawn = True
-        thisChart.SecondTrend = New Trendline
-        TSClearTrend2.Visible = False
-        TweakTrend2ToolStripMenuItem.Enabled = False
+    Private Sub TSClearTrend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSClearTrend1.Click, TSClearTrend2.Click
+        Dim first As Boolean = sender Is TSClearTrend1
+        Dim trend As aTrend = IIf(first, Trend1, Trend2)
+        ClearFibs(trend)
+        trend.Drawn = True
+        If first Then thisChart.FirstTrend = New Trendline Else thisChart.SecondTrend = New Trendline
+        CType(sender, ToolStripItem).Visible = False
+        If first Then TweakTrend1ToolStripMenuItem.Enabled = False Else TweakTrend2ToolStripMenuItem.Enabled = False
         Surface.Refresh()
     End Sub
 

@@ -8,19 +8,16 @@ Public Class DrawingTests
         Program.Start()
         Seed.AddTicker(symbol, aDuration.Three_Months, Seed.Waves(70), #6/30/2026#)
         Seed.Choose(symbol)
-        Return Ui(Function()
-                      ChartSetting.Style = ChartStyle.Line
-                      ChartSetting.MA1.isVisible = False
-                      ChartSetting.MA2.isVisible = False
-                      ChartSetting.ShowVolume = False
-                      ChartSetting.ZigZagVisible = False
-                      ChartSetting.ShowClusters = False
-                      ChartSetting.DecimalPlaces = 2
-                      MainForm.TSbtnDrawChart.PerformClick()
-                      Dim x As NPlot.PhysicalAxis = MainForm.Surface.PhysicalXAxis1Cache
-                      Dim y As NPlot.PhysicalAxis = MainForm.Surface.PhysicalYAxis1Cache
-                      Return New Rectangle(x.PhysicalMin.X, y.PhysicalMin.Y, x.PhysicalLength, y.PhysicalLength)
-                  End Function)
+        Ui(Sub()
+               ChartSetting.Style = ChartStyle.Line
+               ChartSetting.MA1.isVisible = False
+               ChartSetting.MA2.isVisible = False
+               ChartSetting.ShowVolume = False
+               ChartSetting.ZigZagVisible = False
+               ChartSetting.ShowClusters = False
+               ChartSetting.DecimalPlaces = 2
+           End Sub)
+        Return Seed.DrawnArea()
     End Function
 
     Private Function At(ByVal area As Rectangle, ByVal across As Double, ByVal up As Double) As Point

@@ -8,14 +8,11 @@ Public Class FileTests
         Program.Start()
         Seed.AddTicker("FILE", aDuration.Three_Months, Seed.Waves(70), #6/30/2026#)
         Seed.Choose("FILE")
-        Dim area As Rectangle = Ui(Function()
-                                       ChartSetting.Style = ChartStyle.CandleSticks
-                                       ChartSetting.DecimalPlaces = 2
-                                       MainForm.TSbtnDrawChart.PerformClick()
-                                       Dim x As NPlot.PhysicalAxis = MainForm.Surface.PhysicalXAxis1Cache
-                                       Dim y As NPlot.PhysicalAxis = MainForm.Surface.PhysicalYAxis1Cache
-                                       Return New Rectangle(x.PhysicalMin.X, y.PhysicalMin.Y, x.PhysicalLength, y.PhysicalLength)
-                                   End Function)
+        Ui(Sub()
+               ChartSetting.Style = ChartStyle.CandleSticks
+               ChartSetting.DecimalPlaces = 2
+           End Sub)
+        Dim area As Rectangle = Seed.DrawnArea()
         Ui(Sub() MainForm.DrawHorizLine.PerformClick())
         Program.Mouse("Down", New Point(area.Left + area.Width \ 2, area.Top + area.Height \ 3))
         Ui(Sub() MainForm.TSRetrace1.PerformClick())

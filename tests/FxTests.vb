@@ -87,11 +87,7 @@ Public Class FxTests
         Program.Start()
         UsePivotColumns(False)
         Import(FxFile("USDJPY", 90, False))
-        Dim chart As Rectangle = Ui(Function()
-                                        Dim x As NPlot.PhysicalAxis = MainForm.Surface.PhysicalXAxis1Cache
-                                        Dim y As NPlot.PhysicalAxis = MainForm.Surface.PhysicalYAxis1Cache
-                                        Return New Rectangle(x.PhysicalMin.X, y.PhysicalMin.Y, x.PhysicalLength, y.PhysicalLength)
-                                    End Function)
+        Dim chart As Rectangle = Seed.DrawnArea()
         Ui(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, New Object() {New KeyEventArgs(Keys.D)}))
         Program.Mouse("Down", New Point(chart.Left + chart.Width \ 4, chart.Top + chart.Height \ 2))
         Program.Mouse("Move", New Point(chart.Left + chart.Width \ 2, chart.Top + chart.Height \ 2))

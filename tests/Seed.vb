@@ -29,6 +29,16 @@ Public Module Seed
         Return ticker.RecID
     End Function
 
+    ''' <summary>Draws the chosen ticker's chart and gives its plot area on the chart's surface.</summary>
+    Public Function DrawnArea() As Rectangle
+        Return Ui(Function()
+                      MainForm.TSbtnDrawChart.PerformClick()
+                      Dim x As NPlot.PhysicalAxis = MainForm.Surface.PhysicalXAxis1Cache
+                      Dim y As NPlot.PhysicalAxis = MainForm.Surface.PhysicalYAxis1Cache
+                      Return New Rectangle(x.PhysicalMin.X, y.PhysicalMin.Y, x.PhysicalLength, y.PhysicalLength)
+                  End Function)
+    End Function
+
     ''' <summary>Closes that rise and fall in waves around 50.</summary>
     Public Function Waves(ByVal count As Integer) As Double()
         Return Enumerable.Range(0, count).Select(Function(i) Math.Round(50 + 10 * Math.Sin(i / 6.0), 2)).ToArray()
