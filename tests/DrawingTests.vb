@@ -99,22 +99,21 @@ Public Class DrawingTests
         Dim levels() As Double = FibLevels(Trend1)
         Dim labels() As ToolStripStatusLabel = StatusLabels(True)
         For i As Integer = 0 To 4
+            Dim label As ToolStripStatusLabel = labels(i)
             Assert.Equal(expected(i), levels(i), 6)
-            Assert.Equal(Math.Round(expected(i), 2).ToString(), Ui(Function() labels(i).Text))
-            Assert.True(Ui(Function() labels(i).Available), "label " & i)
+            Assert.Equal(Math.Round(expected(i), 2).ToString(), Ui(Function() label.Text))
+            Assert.True(Ui(Function() label.Available))
         Next
         ' A level starts where the trend line reaches its price.
         Dim lineStart As Date = Ui(Function() CDate(Trend1.FibLines(1).AbscissaData(0)))
         Dim atLevel As Point = New Point(finish.X - CInt((finish.X - start.X) * 0.618), 0)
         Dim expectedStart As Date = Ui(Function() Date.FromBinary(CLng(MainForm.Surface.PhysicalXAxis1Cache.PhysicalToWorld(atLevel, False))))
         Assert.InRange((lineStart - expectedStart).TotalHours, -24, 24)
-        Assert.True(Ui(Function() MainForm.TSClearTrend1.Available), "clear")
-        Assert.True(Ui(Function() MainForm.Trend1Separator.Available), "separator")
-        Assert.True(Ui(Function() MainForm.TweakTrend1ToolStripMenuItem.Enabled), "tweak")
+        Assert.True(Ui(Function() MainForm.TSClearTrend1.Available AndAlso MainForm.Trend1Separator.Available AndAlso MainForm.TweakTrend1ToolStripMenuItem.Enabled))
 
         ' Clusters: a second trend whose levels fall on the first's.
         Drag(New Point(start.X + 2, start.Y), New Point(finish.X + 2, finish.Y))
-        Assert.True(Ui(Function() MainForm.TSBtnClearClusters.Available), "clusters")
+        Assert.True(Ui(Function() MainForm.TSBtnClearClusters.Available))
         Choose(Function(m) m.TSBtnClearClusters)
         Assert.False(Ui(Function() MainForm.TSBtnClearClusters.Available))
         Ui(Sub() ChartSetting.ShowClusters = False)
@@ -165,9 +164,10 @@ Public Class DrawingTests
                        Order By Math.Abs(first(i) - second(j)) Select i, j).First()
         Dim labels1() As ToolStripStatusLabel = StatusLabels(True), labels2() As ToolStripStatusLabel = StatusLabels(False)
         For i As Integer = 0 To 4
-            Assert.Equal(If(i = closest.i, Color.Yellow, Color.White), Ui(Function() labels1(i).BackColor))
-            Assert.Equal(If(i = closest.j, Color.Yellow, Color.White), Ui(Function() labels2(i).BackColor))
-            Assert.True(Ui(Function() labels2(i).Available))
+            Dim label1 As ToolStripStatusLabel = labels1(i), label2 As ToolStripStatusLabel = labels2(i)
+            Assert.Equal(If(i = closest.i, Color.Yellow, Color.White), Ui(Function() label1.BackColor))
+            Assert.Equal(If(i = closest.j, Color.Yellow, Color.White), Ui(Function() label2.BackColor))
+            Assert.True(Ui(Function() label2.Available))
         Next
 
         Choose(Function(m) m.TSProject2)
