@@ -250,19 +250,28 @@ Partial Public Class Main
         Dim t1 As Double = Math.Round(CDbl(Trend.TrendLine.DataSource(0)), ChartSetting.DecimalPlaces)
         Dim t2 As Double = Math.Round(CDbl(Trend.TrendLine.DataSource(1)), ChartSetting.DecimalPlaces)
         If endDate = startDate Then Exit Sub
-        Dim labels() As ToolStripStatusLabel = FibLabels(Trend)
         For i As Integer = 0 To 4
             Dim level As Double = GetLocation(t1, t2, FibRatios(i))
-            Trend.FibLines(i) = New NPlot.LinePlot()
-            Trend.FibLines(i).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(i).DataSource = New Double() {t1, t1 + (level - t1) * (ChartMax - startDate).Ticks / (endDate - startDate).Ticks}
-            Trend.FibLines(i).AbscissaData = New Date() {startDate, ChartMax}
-            Surface.Add(Trend.FibLines(i))
-            labels(i).BackColor = Color.White
-            labels(i).ForeColor = Trend.TrendLine.Color
-            labels(i).Text = Math.Round(level, ChartSetting.DecimalPlaces)
-            labels(i).Visible = True
+            DrawLevel(Trend, i, startDate, t1, t1 + (level - t1) * (ChartMax - startDate).Ticks / (endDate - startDate).Ticks, level)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Draws a trend's level i as a line from a date and price to a price at the end of the chart,
+    ''' and shows the level in the trend's status bar label.
+    ''' </summary>
+    Private Sub DrawLevel(ByVal Trend As aTrend, ByVal i As Integer, ByVal FromDate As Date, ByVal FromPrice As Double, ByVal ToPrice As Double, ByVal Level As Double)
+        If Trend.FibLines(i) IsNot Nothing Then Surface.Remove(Trend.FibLines(i))
+        Trend.FibLines(i) = New NPlot.LinePlot()
+        Trend.FibLines(i).Pen.Color = Trend.TrendLine.Color
+        Trend.FibLines(i).DataSource = New Double() {FromPrice, ToPrice}
+        Trend.FibLines(i).AbscissaData = New Date() {FromDate, ChartMax}
+        Surface.Add(Trend.FibLines(i))
+        Dim label As ToolStripStatusLabel = FibLabels(Trend)(i)
+        label.BackColor = Color.White
+        label.ForeColor = Trend.TrendLine.Color
+        label.Text = Math.Round(Level, ChartSetting.DecimalPlaces)
+        label.Visible = True
     End Sub
 
     ''' <summary>
@@ -282,19 +291,9 @@ Partial Public Class Main
             Surface.Add(Trend.ProjLine)
         End If
         If IIf(isFirst, ChartSetting.Trend1DrawMode, ChartSetting.Trend2DrawMode) <> DrawMode.Projections Then Exit Sub
-        Dim labels() As ToolStripStatusLabel = FibLabels(Trend)
         For i As Integer = 0 To 4
             Dim level As Double = Math.Round(ProjPrice + (Trend.EndingPrice - Trend.StartingPrice) * FibRatios(i), ChartSetting.DecimalPlaces)
-            If Trend.FibLines(i) IsNot Nothing Then Surface.Remove(Trend.FibLines(i))
-            Trend.FibLines(i) = New NPlot.LinePlot()
-            Trend.FibLines(i).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(i).DataSource = New Double() {level, level}
-            Trend.FibLines(i).AbscissaData = New Date() {projDate, ChartMax}
-            Surface.Add(Trend.FibLines(i))
-            labels(i).BackColor = Color.White
-            labels(i).ForeColor = Trend.TrendLine.Color
-            labels(i).Text = level
-            labels(i).Visible = True
+            DrawLevel(Trend, i, projDate, level, level, level)
         Next
     End Sub
 
