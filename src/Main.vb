@@ -120,6 +120,7 @@ Partial Public Class Main
             TSClearTrend2.Visible = False
             ChartSetting.MA1.Clear()
             ChartSetting.MA2.Clear()
+            ChartSetting.VolMA.Clear()
 
             ClearSurface()
             Surface.Visible = True

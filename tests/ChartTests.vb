@@ -30,13 +30,28 @@ Public Class ChartTests
         Assert.Equal(0, Seed.Pixels(line, Color.Red))
         Assert.Contains("[Vol", Ui(Function() MainForm.MdiParent.Text))
 
-        ' Without the averages, volume and zigzag only the price is drawn: a line, points, or both.
+        ' The next chart's volume average is its own. Drawn alone, on a tenth of the price scale, none
+        ' of it stands above that chart's volume bars, in the lowest tenth of its prices.
+        Dim lineColour As Color = Ui(Function() ChartSetting.MainLineColor)
         Ui(Sub()
                ChartSetting.MA1.isVisible = False
                ChartSetting.MA2.isVisible = False
-               ChartSetting.ShowVolume = False
                ChartSetting.ZigZagVisible = False
+               ChartSetting.MainLineColor = Color.Transparent
            End Sub)
+        Seed.AddTicker("TENTH", aDuration.Month, Seed.Waves(20).Select(Function(c) c / 10).ToArray(), #6/30/2026#)
+        Seed.Choose("TENTH")
+        Dim area As Rectangle = Seed.DrawnArea()
+        Dim barsTop As Integer = Ui(Function() CInt(MainForm.Surface.PhysicalYAxis1Cache.WorldToPhysical(thisChart.curTicker.LowestPoint + (thisChart.curTicker.HighestPoint - thisChart.curTicker.LowestPoint) * 0.1, False).Y))
+        Dim above As Rectangle = Rectangle.FromLTRB(area.Left + 2, area.Top + 2, area.Right - 2, barsTop - 2)
+        Assert.Equal(above.Width * above.Height, Seed.Pixels(Seed.Picture(), Color.White, above, 10))
+
+        ' Without the averages, volume and zigzag only the price is drawn: a line, points, or both.
+        Ui(Sub()
+               ChartSetting.MainLineColor = lineColour
+               ChartSetting.ShowVolume = False
+           End Sub)
+        Seed.Choose("STYLE")
         Draw(ChartStyle.JustPricePoints)
         Dim justPoints As Bitmap = Seed.Picture()
         Assert.Equal(0, Seed.Pixels(justPoints, ChartSetting.MainLineColor))
