@@ -254,8 +254,13 @@ Partial Public Class Main
     Private Sub HomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomePageToolStripMenuItem.Click
         Try
             Process.Start("http://www.belvirio.com/")
-        Catch ex As Exception
-            ReportError("Main HomePage", ex)
+        Catch
+            ' Where the address can't be started itself, the desktop's opener opens it.
+            Try
+                Process.Start("xdg-open", "http://www.belvirio.com/")
+            Catch ex As Exception
+                ReportError("Main HomePage", ex)
+            End Try
         End Try
     End Sub
 

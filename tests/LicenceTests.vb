@@ -132,6 +132,22 @@ Public Class LicenceTests
                            End Sub)
         Assert.Equal("Grace", ProdStatus.StatusInfo.UserName)
         Assert.False(NewSetup)
+
+        ' Home Page hands the site to the desktop's opener, here one of the test's own on the PATH.
+        Dim opener As String = Path.Combine(Folder, "opener")
+        Dim opened As String = Path.Combine(opener, "opened")
+        Directory.CreateDirectory(opener)
+        File.WriteAllText(Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & opened & ".new"" && mv """ & opened & ".new"" """ & opened & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & Path.Combine(opener, "xdg-open")).WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", opener & ":" & searchPath)
+        Try
+            Ui(Sub() MainForm.HomePageToolStripMenuItem.PerformClick())
+            WaitFor(Function() File.Exists(opened))
+            Assert.Equal("http://www.belvirio.com/", File.ReadAllText(opened).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
     End Sub
 
 End Class
