@@ -105,6 +105,10 @@ Partial Public Class Main
     ''' <summary>D on an FX chart starts the selection of a date range, dragged with the mouse.</summary>
     Private Sub Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.D AndAlso thisChart.FX Then DateRangeSelect = True
+        ' The chart menu's commands answer their keys while the menu is closed.
+        For Each item As ToolStripMenuItem In ContextMenuStrip1.Items
+            If item.Enabled AndAlso item.ShortcutKeys = e.KeyData Then item.PerformClick()
+        Next
     End Sub
 
 #End Region

@@ -1,4 +1,6 @@
-''' <summary>Jobs 5, 6, 8 and 14: drawing a ticker's chart, its bars, its settings, the pointer's coordinates.</summary>
+Imports System.Reflection
+
+''' <summary>Jobs 5, 6, 8 and 14: drawing a ticker's chart, its bars, its settings, the pointer's coordinates and the chart menu's keys.</summary>
 Public Class ChartTests
 
     Private Sub Draw(ByVal style As ChartStyle)
@@ -173,6 +175,17 @@ Public Class ChartTests
         Assert.False(Ui(Function() MainForm.STPrice.Visible))
         Assert.Equal("", Ui(Function() MainForm.STdate.Text))
         Ui(Sub() MainForm.ToggleMouseCoordinatesToolStripMenuItem.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub TheChartMenusKeysPerformItsCommands()
+        Program.Start()
+        Dim pressF5 As Action = Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, New Object() {New KeyEventArgs(Keys.F5)})
+        Ui(Sub() ChartSetting.Coordinates = True)
+        Ui(pressF5)
+        Assert.False(Ui(Function() ChartSetting.Coordinates))
+        Ui(pressF5)
+        Assert.True(Ui(Function() ChartSetting.Coordinates))
     End Sub
 
 End Class
