@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Jobs 5, 6, 8 and 14: drawing a ticker's chart, its bars, its settings, the pointer's coordinates and the chart menu's keys.</summary>
 Public Class ChartTests
 
@@ -180,11 +178,10 @@ Public Class ChartTests
     <Fact>
     Public Sub TheChartMenusKeysPerformItsCommands()
         Program.Start()
-        Dim pressF5 As Action = Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, New Object() {New KeyEventArgs(Keys.F5)})
         Ui(Sub() ChartSetting.Coordinates = True)
-        Ui(pressF5)
+        Program.Key(Keys.F5)
         Assert.False(Ui(Function() ChartSetting.Coordinates))
-        Ui(pressF5)
+        Program.Key(Keys.F5)
         Assert.True(Ui(Function() ChartSetting.Coordinates))
     End Sub
 

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>Jobs 4 and 16: importing a file of FX bars through the ODBC text driver, and its hourly chart.</summary>
 Public Class FxTests
@@ -88,7 +87,7 @@ Public Class FxTests
         UsePivotColumns(False)
         Import(FxFile("USDJPY", 90, False))
         Dim chart As Rectangle = Seed.DrawnArea()
-        Ui(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, New Object() {New KeyEventArgs(Keys.D)}))
+        Program.Key(Keys.D)
         Program.Mouse("Down", New Point(chart.Left + chart.Width \ 4, chart.Top + chart.Height \ 2))
         Program.Mouse("Move", New Point(chart.Left + chart.Width \ 2, chart.Top + chart.Height \ 2))
         Dim bars As FXPriceData() = Ui(Function() thisChart.FXTrades)

@@ -158,6 +158,11 @@ Public Module Program
         Return Nothing
     End Function
 
+    ''' <summary>Presses a key in the form Main, through its key handling.</summary>
+    Public Sub Key(ByVal pressed As Keys)
+        Ui(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainForm, New Object() {New KeyEventArgs(pressed)}))
+    End Sub
+
     ''' <summary>Raises a mouse event of the chart at a point, with the pointer moved there.</summary>
     Public Sub Mouse(ByVal name As String, ByVal location As Point)
         Ui(Sub()
