@@ -102,10 +102,13 @@ Partial Public Class Main
         End If
     End Sub
 
-    ''' <summary>D on an FX chart starts the selection of a date range, dragged with the mouse.</summary>
+    ''' <summary>
+    ''' D on an FX chart starts the selection of a date range, dragged with the mouse; the chart
+    ''' menu's keys perform its commands.
+    ''' </summary>
     Private Sub Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.D AndAlso thisChart.FX Then DateRangeSelect = True
-        ' The chart menu's commands answer their keys while the menu is closed.
+        ' Under Mono a closed menu's items don't act on their keys; on Windows they take the key before KeyDown.
         For Each item As ToolStripMenuItem In ContextMenuStrip1.Items
             If item.Enabled AndAlso item.ShortcutKeys = e.KeyData Then item.PerformClick()
         Next

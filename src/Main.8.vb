@@ -252,12 +252,13 @@ Partial Public Class Main
     End Sub
 
     Private Sub HomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomePageToolStripMenuItem.Click
+        Const site As String = "http://www.belvirio.com/"
         Try
-            Process.Start("http://www.belvirio.com/")
+            Process.Start(site)
         Catch
             ' Where the address can't be started itself, the desktop's opener opens it.
             Try
-                Process.Start("xdg-open", "http://www.belvirio.com/")
+                Process.Start("xdg-open", site)
             Catch ex As Exception
                 ReportError("Main HomePage", ex)
             End Try
