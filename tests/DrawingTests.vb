@@ -200,6 +200,7 @@ Public Class DrawingTests
                                       Program.Click(dialog, "Ok")
                                   End Sub)
                            End Sub)
+        Program.CloseError()
         Assert.Equal(New Double() {45, 55}, Ui(Function() CType(Trend1.TrendLine.DataSource, Double())))
         ' The levels come from the trend's ends on the screen, to a pixel.
         Assert.InRange(FibLevels(Trend1)(1), 55 - 10 * 0.618 - 0.1, 55 - 10 * 0.618 + 0.1)

@@ -79,6 +79,7 @@ Public Class FxTests
         Import(name)
         Assert.Contains("Main ReadChartData", Ui(Function() Global.SystemFibonacciFX.My.MyProject.Forms.DialogError.lblError.Text))
         Assert.DoesNotContain("EMPTY FX", Ui(Function() MainForm.TScboTickers.Items.Cast(Of String)().ToList()))
+        Program.CloseError()
     End Sub
 
     <Fact>

@@ -42,6 +42,7 @@ Public Class LicenceTests
         Call New SysSetupTableAdapter().Fill(setup)
         Assert.Equal("0", setup(0).DVal)
         Assert.Contains("no usage days", Ui(Function() Forms.DialogError.lblError.Text))
+        Program.CloseError()
     End Sub
 
     <Fact>

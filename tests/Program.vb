@@ -143,6 +143,11 @@ Public Module Program
                                                End Sub))
     End Sub
 
+    ''' <summary>Closes the error that ReportError showed, as the user does: left open, it covers the chart.</summary>
+    Public Sub CloseError()
+        Ui(Sub() Click(Global.SystemFibonacciFX.My.MyProject.Forms.DialogError, "Close"))
+    End Sub
+
     ''' <summary>Clicks the dialog's button with this text.</summary>
     Public Sub Click(ByVal dialog As Control, ByVal text As String)
         Find(Of Button)(dialog, text).PerformClick()
