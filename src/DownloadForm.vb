@@ -349,9 +349,9 @@ Public Class DownloadForm
                         .EndEdit()
                         TickersTableAdapter.Update(SystemFXDataset)
                         HistoryBindingSource.RemoveFilter()
-                        ' Removes the selected combo entry. The rebuilt ticker's description is
-                        ' added back below.
-                        Main.TScboTickers.Items.RemoveAt(Main.TScboTickers.SelectedIndex())
+                        ' Removes the ticker's combo entry, selected or not. The rebuilt ticker's
+                        ' description is added back below.
+                        Main.TScboTickers.Items.Remove(thisChart.curTicker.Desc)
                     End If
                 End If
             End With

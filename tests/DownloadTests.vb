@@ -43,6 +43,16 @@ Public Class DownloadTests
         Assert.StartsWith(thisChart.curTicker.LastTradeDate & " [" & thisChart.curTicker.LastTrade & " ", Ui(Function() MainForm.MdiParent.Text))
         Download("IBM", 3)
         Assert.Equal(rows, HistoryRows("IBM 6 Months"))
+        ' As on a later day's start, no ticker is chosen and the stored quote is an older day's: the
+        ' ticker is rebuilt from the new download.
+        Dim data As New SystemFXDataSet
+        Dim tickers As New TickersTableAdapter
+        tickers.Fill(data.Tickers)
+        data.Tickers.Single(Function(t) t.Desc = "IBM 6 Months").LastTradeDate = CStr(Today.AddDays(-1))
+        tickers.Update(data.Tickers)
+        Ui(Sub() MainForm.TScboTickers.SelectedIndex = -1)
+        Download("IBM", 3)
+        Assert.Equal(rows, HistoryRows("IBM 6 Months"))
     End Sub
 
     <Fact>
