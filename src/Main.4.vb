@@ -222,6 +222,7 @@ Partial Public Class Main
 
                     Next
 
+                    If PP.curVal > 0 And ChartSetting.ShowPivotPoints Then Surface.Add(PP.Line)
                     If PP.curVal > 0 Then PP.Line = Nothing
 
 

@@ -12,7 +12,7 @@ Public Class FxTests
             Dim close As Double = Math.Round(1.1 + 0.02 * Math.Sin(i / 20.0), 4)
             Dim line As String = Format(time, "yyyy-MM-dd") & "," & Format(time, "HH:mm") & "," & _
                 Str(close - 0.001).Trim() & "," & Str(close + 0.002).Trim() & "," & Str(close - 0.002).Trim() & "," & Str(close).Trim()
-            If pivots Then line &= "," & Str(close).Trim() & "," & Str(close + 0.01).Trim() & "," & Str(close + 0.02).Trim() & "," & Str(close + 0.03).Trim() & "," & Str(close - 0.01).Trim() & "," & Str(close - 0.02).Trim() & "," & Str(close - 0.03).Trim()
+            If pivots Then line &= "," & Str(close + 0.005).Trim() & "," & Str(close + 0.01).Trim() & "," & Str(close + 0.02).Trim() & "," & Str(close + 0.03).Trim() & "," & Str(close - 0.01).Trim() & "," & Str(close - 0.02).Trim() & "," & Str(close - 0.03).Trim()
             lines.Add(line)
         Next
         lines.Insert(0, "Date,Time,Open,High,Low,Close" & IIf(pivots, ",PP,R1,R2,R3,S1,S2,S3", ""))
@@ -55,6 +55,8 @@ Public Class FxTests
         ' The bars of the first two months only lead up to the chart.
         Assert.Equal(#3/5/2026#, Ui(Function() thisChart.curTicker.StartDate))
         Dim withPivots As Integer = Seed.Pixels(Seed.Picture(), Color.Black, 300)
+        ' The central pivot is drawn with the levels: here at a low of the drawn waves.
+        Assert.True(Seed.Pixels(Seed.Picture(), Color.Black, Seed.Around(bars(446).TradeDate, bars(446).PP), 300) > 0)
         Ui(Sub()
                ChartSetting.ShowPivotPoints = False
                MainForm.TSbtnDrawChart.PerformClick()
