@@ -47,6 +47,7 @@ Public Class DownloadForm
         'Listing 8.10 Fill the rectangle with the gradient
 
         e.Graphics.FillRectangle(lgb, rect)
+        lgb.Dispose()
     End Sub
     Private Sub btnTryAgain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTryAgain.Click
         Try
@@ -173,6 +174,7 @@ Public Class DownloadForm
     ''' </summary>
     Private Function DownloadData(ByVal Duration) As Boolean
         Dim sFile, sFile2 As String
+        Dim sr1, sr2 As StreamReader
         Try
             If InternetConnection() = False Then
                 MsgBox("You are not connected to the internet", MsgBoxStyle.Information, "No Internet Connection Detected")
@@ -195,7 +197,7 @@ Public Class DownloadForm
             Dim monthNow As String = Format(Month(Now) - 1, "00")
 
 
-            q = HttpUtility.UrlDecode("http://ichart.finance.yahoo.com/table.csv?s=" & thisChart.curTicker.Symbol & "&a=" & sMonth & "&b=1&c=" & Year(dEndDate) & "&d=" & monthNow & "&e=" & dayNow & "&f=" & Year(Now) & "&g=d&ignore=.csv")
+            q = "http://ichart.finance.yahoo.com/table.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&a=" & sMonth & "&b=1&c=" & Year(dEndDate) & "&d=" & monthNow & "&e=" & dayNow & "&f=" & Year(Now) & "&g=d&ignore=.csv"
 
             ' Both files sit in TickerFolder and are named from the symbol, so ABC gives "ABC.csv"
             ' and "ABC1.csv".
@@ -204,7 +206,7 @@ Public Class DownloadForm
 
             ' The quote file holds one line. The code reads its fields by position: 1 last trade,
             ' 2 date, 3 time, 4 change, 5 open, 6 high, 7 low, 8 volume.
-            q = HttpUtility.UrlDecode("http://finance.yahoo.com/d/quotes.csv?s=" & thisChart.curTicker.Symbol & "&f=sl1d1t1c1ohgv&e=.csv")
+            q = "http://finance.yahoo.com/d/quotes.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&f=sl1d1t1c1ohgv&e=.csv"
             sFile2 = TickerFolder & "\" & thisChart.curTicker.Symbol & "1.csv"
             WC.DownloadFile(q, sFile2)
 
@@ -212,7 +214,6 @@ Public Class DownloadForm
 
             Dim line As String
 
-            Dim sr2 As StreamReader
             sr2 = New StreamReader(sFile2)
 
             line = sr2.ReadLine()
@@ -400,7 +401,6 @@ Public Class DownloadForm
 
             ' Load from csv to database
 
-            Dim sr1 As StreamReader
             sr1 = New StreamReader(sFile)
             ' The first line is the column header and is discarded.
             line = sr1.ReadLine()
@@ -463,6 +463,9 @@ Public Class DownloadForm
                 Return False
             End If
         Catch ex As Exception
+            ' The files are closed before they are deleted.
+            If sr2 IsNot Nothing Then sr2.Close()
+            If sr1 IsNot Nothing Then sr1.Close()
             If sFile <> "" Then File.Delete(sFile)
             ReportError("TransmissionForm DownloadData", ex)
             Return False

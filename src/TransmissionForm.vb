@@ -99,6 +99,7 @@ Public Class TransmissionForm
         rect = New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
         lgb = New Drawing2D.LinearGradientBrush(rect, Color.DodgerBlue, Color.GhostWhite, Drawing2D.LinearGradientMode.BackwardDiagonal)
         e.Graphics.FillRectangle(lgb, rect)
+        lgb.Dispose()
     End Sub
 
     Private Sub btnTryAgain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTryAgain.Click
