@@ -156,7 +156,7 @@ Partial Public Class Main
 
                 If xx = 1 Then
                     CurDate1 = CurDate
-                    CurDate2 = CurDate
+                    CurDate2 = thisChart.Trades(TradeCurve1).TradeDate
                 Else
                     CurDate1 = CurDate
                     CurDate2 = thisChart.Trades(TradeCurve1).TradeDate

@@ -32,6 +32,7 @@ Partial Public Class Main
             ' rest.
             If DateRangeSelect Then
                 XStart = clickLoc.X
+                Surface.RemoveInteraction(VG)
                 VG = New NPlot.Windows.PlotSurface2D.Interactions.VerticalGuideline
                 Surface.AddInteraction(VG)
                 DateRangeStart = CDate(GetDate(Surface, clickLoc))
@@ -90,6 +91,7 @@ Partial Public Class Main
                     Trend1.ArcsDrawn = False
                     If ChartSetting.Trend1DrawArcs Then
                         g = Surface.CreateGraphics
+                        Dim arcPen As New Pen(Trend1.TrendLine.Color, 1)
                         g.CompositingQuality = CompositingQuality.HighQuality
                         g.SmoothingMode = SmoothingMode.HighQuality
                         ' Eight circles around the click: the first radius is the first value of
@@ -97,21 +99,23 @@ Partial Public Class Main
                         ' example, 10 gives 16.18, 26.18 and so on, up to about 290 for the
                         ' eighth.
                         Dim radius As Single = CSng(Trend1.FibLines(0).DataSource(0))
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
                         radius = CSng(radius * 1.618)
-                        g.DrawEllipse(New Pen(Trend1.TrendLine.Color, 1), e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
+                        arcPen.Dispose()
+                        g.Dispose()
                         Trend1.ArcsDrawn = True
                     End If
 
@@ -198,6 +202,8 @@ Partial Public Class Main
                     ' brush (alpha 98 of 255); XStart then advances, so strips pile up on screen
                     ' until the next Refresh.
                     c.FillRectangle(curBrush, CInt(XStart), Surface.PhysicalYAxis1Cache.PhysicalMin.Y, CInt(clickLoc.X - XStart), Surface.PhysicalYAxis1Cache.PhysicalLength)
+                    c.Dispose()
+                    curBrush.Dispose()
                     XStart = clickLoc.X
                 Else
                     Select Case ChartSetting.DrawingTool

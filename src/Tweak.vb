@@ -56,9 +56,10 @@ Public Class Tweak
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Try
+            ' Every price is converted once before any is written: non-numeric input throws, the
+            ' error is reported, the dialog stays open, and the trend is left as it was.
+            Dim Prices() As Double = {txtStartPrice.Text, txtEndPrice.Text, IIf(txtProjPrice.Enabled, txtProjPrice.Text, 0)}
             If Me.Text = "Tweak Trend1" Then
-                ' Text converts on assignment; non-numeric input throws, the error is reported,
-                ' the dialog stays open, and any earlier assignment stays applied.
                 Trend1.StartingPrice = txtStartPrice.Text
                 Trend1.EndingPrice = txtEndPrice.Text
                 If txtProjPrice.Enabled Then
