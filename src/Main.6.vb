@@ -12,7 +12,6 @@ Partial Public Class Main
     Private pStart As Point
     Private VG As NPlot.Windows.PlotSurface2D.Interactions.VerticalGuideline
     Private HG As NPlot.Windows.PlotSurface2D.Interactions.HorizontalGuideline
-    Private g As Graphics
     Private DateRangeSelect As Boolean
     Private DateRangeStart, DateRangeEnd As Date
     Private c As Graphics
@@ -90,32 +89,7 @@ Partial Public Class Main
                     ' drew them.
                     Trend1.ArcsDrawn = False
                     If ChartSetting.Trend1DrawArcs Then
-                        g = Surface.CreateGraphics
-                        Dim arcPen As New Pen(Trend1.TrendLine.Color, 1)
-                        g.CompositingQuality = CompositingQuality.HighQuality
-                        g.SmoothingMode = SmoothingMode.HighQuality
-                        ' Eight circles around the click: the first radius is the first value of
-                        ' FibLines(0), and each later one is 1.618 times the one before. For
-                        ' example, 10 gives 16.18, 26.18 and so on, up to about 290 for the
-                        ' eighth.
-                        Dim radius As Single = CSng(Trend1.FibLines(0).DataSource(0))
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        radius = CSng(radius * 1.618)
-                        g.DrawEllipse(arcPen, e.X - radius, e.Y - radius, radius * 2, radius * 2)
-                        arcPen.Dispose()
-                        g.Dispose()
+                        RedrawArcs()
                         Trend1.ArcsDrawn = True
                     End If
 

@@ -297,7 +297,11 @@ Partial Public Class Main
         Next
     End Sub
 
-    ''' <summary>Draws Trend1's arcs around its projection point again, after a repaint erased them.</summary>
+    ''' <summary>
+    ''' Draws Trend1's eight arcs around its projection point, at its click and again after a repaint
+    ''' erased them: the first radius is the first value of FibLines(0), and each later one is 1.618
+    ''' times the one before.
+    ''' </summary>
     Private Sub RedrawArcs()
         If Trend1.FibLines(0) Is Nothing Then Exit Sub
         Using arcs As Graphics = Surface.CreateGraphics, arcPen As New Pen(Trend1.TrendLine.Color, 1)
