@@ -154,13 +154,8 @@ Partial Public Class Main
                 MyMarker.DataSource = New Double() {PrevPoint}
                 MyMarker.AbscissaData = New Date() {CurDate}
 
-                If xx = 1 Then
-                    CurDate1 = CurDate
-                    CurDate2 = thisChart.Trades(TradeCurve1).TradeDate
-                Else
-                    CurDate1 = CurDate
-                    CurDate2 = thisChart.Trades(TradeCurve1).TradeDate
-                End If
+                CurDate1 = CurDate
+                CurDate2 = thisChart.Trades(TradeCurve1).TradeDate
 
                 ' Section for adding Volume chart series
                 If ChartSetting.ShowVolume Then

@@ -222,8 +222,10 @@ Partial Public Class Main
 
                     Next
 
-                    If PP.curVal > 0 And ChartSetting.ShowPivotPoints Then Surface.Add(PP.Line)
-                    If PP.curVal > 0 Then PP.Line = Nothing
+                    If PP.curVal > 0 Then
+                        If ChartSetting.ShowPivotPoints Then Surface.Add(PP.Line)
+                        PP.Line = Nothing
+                    End If
 
 
                 End If

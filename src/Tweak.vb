@@ -56,20 +56,20 @@ Public Class Tweak
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Try
-            ' Every price is converted once before any is written: non-numeric input throws, the
+            ' Every price is converted before any is written: non-numeric input throws, the
             ' error is reported, the dialog stays open, and the trend is left as it was.
             Dim Prices() As Double = {txtStartPrice.Text, txtEndPrice.Text, IIf(txtProjPrice.Enabled, txtProjPrice.Text, 0)}
             If Me.Text = "Tweak Trend1" Then
-                Trend1.StartingPrice = txtStartPrice.Text
-                Trend1.EndingPrice = txtEndPrice.Text
+                Trend1.StartingPrice = Prices(0)
+                Trend1.EndingPrice = Prices(1)
                 If txtProjPrice.Enabled Then
-                    Trend1.ProjPrice = txtProjPrice.Text
+                    Trend1.ProjPrice = Prices(2)
                 End If
             Else
-                Trend2.StartingPrice = txtStartPrice.Text
-                Trend2.EndingPrice = txtEndPrice.Text
+                Trend2.StartingPrice = Prices(0)
+                Trend2.EndingPrice = Prices(1)
                 If txtProjPrice.Enabled Then
-                    Trend2.ProjPrice = txtProjPrice.Text
+                    Trend2.ProjPrice = Prices(2)
                 End If
             End If
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
