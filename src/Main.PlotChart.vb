@@ -21,32 +21,27 @@ Partial Public Class Main
             Dim High As Double
             Dim Low As Double
             Dim Close As Double
-            Dim DayBef As Double
-            Dim PrevPoint As Double
+            Dim NextClose As Double
             Dim TradeCount As Integer
-            Dim TradeCurve As Integer
-            Dim TradeCurve1 As Integer
+            Dim PrevTrade As Integer
+            Dim NextTrade As Integer
             Dim barwidth As Double
             Dim CurDate As Date
-            Dim CurDate1 As Date
-            Dim CurDate2 As Date
-            Dim ZZ As Double = -1
-            Dim DayTicks As LinePlot
+            Dim NextDate As Date
+            Dim VolMALine As LinePlot
             Dim Xaxis As New TradingDateTimeAxis
             Dim VolDivider As Double
-            Dim Last As LinePlot
-            Dim First As LinePlot
-            Dim StartDot As PointPlot
+            Dim MainLine As LinePlot
+            Dim ExtentLine As LinePlot
             Dim xx As Integer
             Dim cnt As Integer
-            Dim item1 As ListViewItem
             Dim mA1Plot As LinePlot
             Dim mA2Plot As LinePlot
             Dim MyMarker As PointPlot
-            Dim cSeries1 As CandlePlot
+            Dim VolBar As CandlePlot
             Dim w As Double
-            Dim W1 As Double
-            Dim Line1 As LinePlot
+            Dim VolTop As Double
+            Dim ZigLine As LinePlot
 
             If thisChart Is Nothing Then
                 thisChart = New SystemFibonacciFX.ChartDetail(False)
@@ -74,8 +69,8 @@ Partial Public Class Main
             End If
 
             ' Create transparent plot to extend x-axis for projections
-            First = New LinePlot
-            With First
+            ExtentLine = New LinePlot
+            With ExtentLine
                 .Pen.Color = Color.Transparent
                 ' Two points at the last adjusted close spanning StartDate to ChartMax. They only
                 ' widen the x-axis range.
@@ -90,7 +85,7 @@ Partial Public Class Main
                     ChartMax = DateAdd(DateInterval.Hour, w * 0.2, thisChart.curTicker.EndDate)
                     .AbscissaData = New Date() {thisChart.curTicker.StartDate, ChartMax}
                 End If
-                Surface.Add(First)
+                Surface.Add(ExtentLine)
             End With
 
             xx = 1
@@ -123,70 +118,64 @@ Partial Public Class Main
                 High = Round(thisChart.Trades(xx).High, ChartSetting.DecimalPlaces)
                 Low = Round(thisChart.Trades(xx).Low, ChartSetting.DecimalPlaces)
                 Close = Round(thisChart.Trades(xx).Close, ChartSetting.DecimalPlaces)
-                If ZZ = -1 Then ZZ = Close
-                PrevPoint = Close
 
-                ' TradeCurve1 is the next trade's index, capped at the last trade. Each line
-                ' segment therefore joins the current trade to the following one, and DayBef
-                ' actually holds the next trade's close, not the previous day's.
+                ' NextTrade is the next trade's index, capped at the last trade. Each line
+                ' segment therefore joins the current trade to the following one.
                 If xx < TradeCount Then
-                    TradeCurve1 = xx + 1
+                    NextTrade = xx + 1
                 Else
-                    TradeCurve1 = TradeCount
+                    NextTrade = TradeCount
                 End If
 
-                ' TradeCurve is the previous trade's index. The first trade compares against
+                ' PrevTrade is the previous trade's index. The first trade compares against
                 ' itself, so its volume bar is always grey.
                 If xx = 1 Then
-                    TradeCurve = xx
+                    PrevTrade = xx
                 Else
-                    TradeCurve = xx - 1
+                    PrevTrade = xx - 1
                 End If
 
-                DayBef = Round(thisChart.Trades(TradeCurve1).Close, ChartSetting.DecimalPlaces)
-
-                item1 = New ListViewItem
+                NextClose = Round(thisChart.Trades(NextTrade).Close, ChartSetting.DecimalPlaces)
 
                 'MA Section
-                If ChartSetting.MA1.IsVisible Then ChartSetting.MA1.CalculateMA(PrevPoint)
-                If ChartSetting.MA2.IsVisible Then ChartSetting.MA2.CalculateMA(PrevPoint)
+                If ChartSetting.MA1.IsVisible Then ChartSetting.MA1.CalculateMA(Close)
+                If ChartSetting.MA2.IsVisible Then ChartSetting.MA2.CalculateMA(Close)
 
-                MyMarker.DataSource = New Double() {PrevPoint}
+                MyMarker.DataSource = New Double() {Close}
                 MyMarker.AbscissaData = New Date() {CurDate}
 
-                CurDate1 = CurDate
-                CurDate2 = thisChart.Trades(TradeCurve1).TradeDate
+                NextDate = thisChart.Trades(NextTrade).TradeDate
 
                 ' Section for adding Volume chart series
                 If ChartSetting.ShowVolume Then
 
-                    cSeries1 = New CandlePlot()
-                    DayTicks = New LinePlot
-                    DayTicks.Pen.Width = 1
-                    DayTicks.Pen.DashStyle = Drawing2D.DashStyle.Dot
-                    With cSeries1
+                    VolBar = New CandlePlot()
+                    VolMALine = New LinePlot
+                    VolMALine.Pen.Width = 1
+                    VolMALine.Pen.DashStyle = Drawing2D.DashStyle.Dot
+                    With VolBar
                         ' Scale volume into price units. For example, with a range of 50
                         ' (VolDivider 5) and volume at half the highest, the bar top is
                         ' LowestPoint + 2.5.
-                        W1 = ((thisChart.Trades(xx).Volume / thisChart.curTicker.HighestVolume) * VolDivider) + thisChart.curTicker.LowestPoint
+                        VolTop = ((thisChart.Trades(xx).Volume / thisChart.curTicker.HighestVolume) * VolDivider) + thisChart.curTicker.LowestPoint
                         ' Surface width per trade divided by 1.5, never below 0.6. For example,
                         ' 600 wide with 200 trades gives 2.
                         barwidth = (Surface.Width / TradeCount) / 1.5
                         If barwidth < 0.6 Then barwidth = 0.6
-                        ' Both branches give a bar from LowestPoint up to W1. Only which end
+                        ' Both branches give a bar from LowestPoint up to VolTop. Only which end
                         ' counts as open changes, and both body colours are white.
                         If Open < Close Then
                             .OpenData = New Double() {thisChart.curTicker.LowestPoint}
-                            .CloseData = New Double() {W1}
+                            .CloseData = New Double() {VolTop}
                             .LowData = .OpenData
                             .HighData = .CloseData
                         Else
                             .CloseData = New Double() {thisChart.curTicker.LowestPoint}
-                            .OpenData = New Double() {W1}
+                            .OpenData = New Double() {VolTop}
                             .LowData = .CloseData
                             .HighData = .OpenData
                         End If
-                        If Close >= thisChart.Trades(TradeCurve).Close Then
+                        If Close >= thisChart.Trades(PrevTrade).Close Then
                             .Color = Color.LightGray
                         Else
                             .Color = Color.LightPink
@@ -194,40 +183,40 @@ Partial Public Class Main
                         .BullishColor = Color.White
                         .BearishColor = Color.White
                         .StickWidth = barwidth
-                        cSeries1.AbscissaData = New Date() {CurDate}
+                        VolBar.AbscissaData = New Date() {CurDate}
                         ' Trades before StartDate still feed the moving averages, volume average
                         ' and zigzag so they are warmed up, but nothing for them is drawn.
                         If CurDate >= thisChart.curTicker.StartDate Then
-                            Surface.Add(cSeries1)
+                            Surface.Add(VolBar)
                             thisChart.curTicker.LastVolume = thisChart.Trades(xx).Volume
                         End If
                     End With
 
                     ' Volume Moving Average
-                    ChartSetting.VolMA.CalculateMA(cSeries1.HighData(0))
-                    DayTicks.DataSource = New Double() {ChartSetting.VolMA.PrevPoint, ChartSetting.VolMA.CurPoint}
-                    DayTicks.AbscissaData = New Date() {CurDate, thisChart.Trades(TradeCurve1).TradeDate}
-                    cSeries1 = Nothing
+                    ChartSetting.VolMA.CalculateMA(VolBar.HighData(0))
+                    VolMALine.DataSource = New Double() {ChartSetting.VolMA.PrevPoint, ChartSetting.VolMA.CurPoint}
+                    VolMALine.AbscissaData = New Date() {CurDate, thisChart.Trades(NextTrade).TradeDate}
+                    VolBar = Nothing
 
-                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(DayTicks)
+                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(VolMALine)
 
                 End If
 
                 ' Draw main series chart
                 Select Case ChartSetting.Style
                     Case ChartStyle.PricePoints, ChartStyle.Line
-                        Last = New LinePlot
-                        Last.Pen.Color = ChartSetting.MainLineColor
-                        Last.DataSource = New Double() {PrevPoint, DayBef}
-                        Last.AbscissaData = New Date() {CurDate1, CurDate2}
-                        If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(Last)
+                        MainLine = New LinePlot
+                        MainLine.Pen.Color = ChartSetting.MainLineColor
+                        MainLine.DataSource = New Double() {Close, NextClose}
+                        MainLine.AbscissaData = New Date() {CurDate, NextDate}
+                        If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(MainLine)
                         If ChartSetting.Style = ChartStyle.PricePoints Then
-                            Last.Pen.Width = 1
+                            MainLine.Pen.Width = 1
                             If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(MyMarker)
                         Else
-                            Last.Pen.Width = 2
+                            MainLine.Pen.Width = 2
                         End If
-                        Last = Nothing
+                        MainLine = Nothing
 
                     Case ChartStyle.JustPricePoints
                         If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(MyMarker)
@@ -258,9 +247,9 @@ Partial Public Class Main
 
                 'ZigZag
                 If ChartSetting.ZigZagVisible Then
-                    Line1 = New LinePlot
-                    Line1.Pen.Color = ChartSetting.ZigZagColor
-                    Line1.Pen.Width = 2
+                    ZigLine = New LinePlot
+                    ZigLine.Pen.Color = ChartSetting.ZigZagColor
+                    ZigLine.Pen.Width = 2
 
                     ' Slope holds zigzag state, cleared at the top. While Peak and Start are both
                     ' zero, or the trade is before StartDate, the trend restarts at this close.
@@ -269,9 +258,9 @@ Partial Public Class Main
                         Slope.Peak = Close
                         Slope.X1 = CurDate
                         Slope.Start = Close
-                        Slope.X2 = thisChart.Trades(TradeCurve1).TradeDate
-                        Slope.Peak = DayBef
-                        Slope.Uptrend = DayBef >= Close
+                        Slope.X2 = thisChart.Trades(NextTrade).TradeDate
+                        Slope.Peak = NextClose
+                        Slope.Uptrend = NextClose >= Close
                     Else
                         ' Draw the last line to trade
                         If xx = TradeCount Then
@@ -281,8 +270,8 @@ Partial Public Class Main
                                 Slope.Peak = Low
                             End If
                             Slope.X2 = CurDate
-                            Line1.DataSource = New Double() {Slope.Start, Slope.Peak}
-                            Line1.AbscissaData = New Date() {Slope.X1, Slope.X2}
+                            ZigLine.DataSource = New Double() {Slope.Start, Slope.Peak}
+                            ZigLine.AbscissaData = New Date() {Slope.X1, Slope.X2}
                         End If
 
                         If Slope.Uptrend Then
@@ -293,54 +282,54 @@ Partial Public Class Main
                                 ' the pending leg to be drawn.
                                 If Math.Abs(Close - Slope.Peak) > Slope.Peak * (ChartSetting.ZigZag / 100) Or xx = TradeCount Then
                                     Slope.Uptrend = False '(Down Trending)
-                                    Line1.DataSource = New Double() {Slope.Start, Slope.Peak}
-                                    Line1.AbscissaData = New Date() {Slope.X1, Slope.X2}
+                                    ZigLine.DataSource = New Double() {Slope.Start, Slope.Peak}
+                                    ZigLine.AbscissaData = New Date() {Slope.X1, Slope.X2}
                                     Slope.Start = Slope.Peak
                                     Slope.Peak = Low
                                     Slope.X1 = Slope.X2
-                                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(Line1)
+                                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(ZigLine)
                                     Slope.X2 = CurDate
                                 End If
                             Else
                                 ' While the trend continues, the close is at or beyond the peak,
                                 ' so High (or Low, below) moves the peak further out, not back.
                                 Slope.Peak = High
-                                Line1.DataSource = New Double() {Slope.Start, Slope.Peak}
-                                Line1.AbscissaData = New Date() {Slope.X1, Slope.X2}
+                                ZigLine.DataSource = New Double() {Slope.Start, Slope.Peak}
+                                ZigLine.AbscissaData = New Date() {Slope.X1, Slope.X2}
                                 Slope.X2 = CurDate
                             End If
                         Else
                             If Close > Slope.Peak Then
                                 If Math.Abs(Close - Slope.Peak) > Slope.Peak * (ChartSetting.ZigZag / 100) Or xx = TradeCount Then
                                     Slope.Uptrend = True
-                                    Line1.DataSource = New Double() {Slope.Start, Slope.Peak}
-                                    Line1.AbscissaData = New Date() {Slope.X1, Slope.X2}
+                                    ZigLine.DataSource = New Double() {Slope.Start, Slope.Peak}
+                                    ZigLine.AbscissaData = New Date() {Slope.X1, Slope.X2}
                                     Slope.Start = Slope.Peak
                                     Slope.Peak = High
                                     Slope.X1 = Slope.X2
-                                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(Line1)
+                                    If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(ZigLine)
                                     Slope.X2 = CurDate
                                 End If
                             Else
                                 Slope.Peak = Low
-                                Line1.DataSource = New Double() {Slope.Start, Slope.Peak}
-                                Line1.AbscissaData = New Date() {Slope.X1, Slope.X2}
+                                ZigLine.DataSource = New Double() {Slope.Start, Slope.Peak}
+                                ZigLine.AbscissaData = New Date() {Slope.X1, Slope.X2}
                                 Slope.X2 = CurDate
                             End If
                         End If
-                        Line1 = Nothing
+                        ZigLine = Nothing
                     End If ' ZigZag Peak <> 0
                 End If ' ZigZag Visible
 
                 If ChartSetting.MA1.IsVisible And xx > 0 Then
                     mA1Plot.DataSource = New Double() {ChartSetting.MA1.PrevPoint, ChartSetting.MA1.CurPoint}
-                    mA1Plot.AbscissaData = New Date() {CurDate, thisChart.Trades(TradeCurve1).TradeDate}
+                    mA1Plot.AbscissaData = New Date() {CurDate, thisChart.Trades(NextTrade).TradeDate}
                     If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(mA1Plot)
                 End If
 
                 If ChartSetting.MA2.IsVisible And xx > 0 Then
                     mA2Plot.DataSource = New Double() {ChartSetting.MA2.PrevPoint, ChartSetting.MA2.CurPoint}
-                    mA2Plot.AbscissaData = New Date() {CurDate, thisChart.Trades(TradeCurve1).TradeDate}
+                    mA2Plot.AbscissaData = New Date() {CurDate, thisChart.Trades(NextTrade).TradeDate}
                     If CurDate >= thisChart.curTicker.StartDate Then Surface.Add(mA2Plot)
                 End If
 
@@ -348,23 +337,18 @@ Partial Public Class Main
 
                 mA1Plot = Nothing
                 mA2Plot = Nothing
-                DayTicks = Nothing
+                VolMALine = Nothing
 
                 ' Redraws after every trade so the chart builds up visibly.
                 If ChartSetting.Progressive Then Surface.Refresh()
-                ZZ = Close
 
             Loop ' Trades
-            ' TradeCurve1 is capped, so after the loop DayBef is the last trade's close, which is
+            ' NextTrade is capped, so after the loop NextClose is the last trade's close, which is
             ' fed to the averages once more.
-            PrevPoint = DayBef
 
             ' Run Indicators
-            If ChartSetting.MA1.IsVisible Then ChartSetting.MA1.CalculateMA(PrevPoint)
-            If ChartSetting.MA2.IsVisible Then ChartSetting.MA2.CalculateMA(PrevPoint)
-
-            Last = New LinePlot
-            StartDot = New PointPlot
+            If ChartSetting.MA1.IsVisible Then ChartSetting.MA1.CalculateMA(NextClose)
+            If ChartSetting.MA2.IsVisible Then ChartSetting.MA2.CalculateMA(NextClose)
 
             ' Pad the y range by the full price range on each side, floored at zero. For example,
             ' a range of 90 to 110 becomes 70 to 130, and 10 to 50 becomes 0 to 90.
@@ -380,7 +364,6 @@ Partial Public Class Main
             End If
 
             Surface.YAxis1.TicksIndependentOfPhysicalExtent = True
-            Surface.YAxis2 = New Axis
             ' The right axis is the same object as the left one, so both show identical scales.
             Surface.YAxis2 = Surface.YAxis1
             Surface.Refresh()

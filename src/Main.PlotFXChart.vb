@@ -33,11 +33,10 @@ Partial Public Class Main
             dim nextVal%
             Dim nextclose, curval As Double
 
-            Dim datatouse As Double
-            Dim curDate As Date
+            Dim nextDate As Date
 
-            Dim lastClose As Double
-            Dim nexthigh, nextlow, nextopen As Double
+            Dim curOpen As Double
+            Dim curHigh, curLow As Double
 
             Dim R(3) As PivotPoint
             Dim PP As PivotPoint
@@ -103,16 +102,15 @@ Partial Public Class Main
 
             While i <= ArrLast
 
-                Dim PrevLine As New LinePlot
-                Dim NexLine As New LinePlot
+                Dim MA1Line As New LinePlot
+                Dim MA2Line As New LinePlot
                 Dim ClosePoint As New PointPlot
 
-                ' lastClose holds the bar's Open; it becomes the candle's open. All values are
-                ' rounded to the display precision first, so the tracked high and low match what
-                ' is drawn.
-                lastClose = Math.Round(thisChart.FXTrades(i).Open, ChartSetting.DecimalPlaces)
-                nexthigh = Math.Round(thisChart.FXTrades(i).High, ChartSetting.DecimalPlaces)
-                nextlow = Math.Round(thisChart.FXTrades(i).Low, ChartSetting.DecimalPlaces)
+                ' All values are rounded to the display precision first, so the tracked high and
+                ' low match what is drawn.
+                curOpen = Math.Round(thisChart.FXTrades(i).Open, ChartSetting.DecimalPlaces)
+                curHigh = Math.Round(thisChart.FXTrades(i).High, ChartSetting.DecimalPlaces)
+                curLow = Math.Round(thisChart.FXTrades(i).Low, ChartSetting.DecimalPlaces)
                 curval = Math.Round(thisChart.FXTrades(i).Close, ChartSetting.DecimalPlaces)
 
                 R(1).curVal = Math.Round(thisChart.FXTrades(i).R1, ChartSetting.DecimalPlaces)
@@ -133,7 +131,6 @@ Partial Public Class Main
                     nextVal = i + 1
                 End If
 
-                nextopen = Math.Round(thisChart.FXTrades(nextVal).Close, ChartSetting.DecimalPlaces)
                 nextclose = Math.Round(thisChart.FXTrades(nextVal).Close, ChartSetting.DecimalPlaces)
 
                 R(1).NexVal = Math.Round(thisChart.FXTrades(nextVal).R1, ChartSetting.DecimalPlaces)
@@ -144,10 +141,9 @@ Partial Public Class Main
                 S(2).NexVal = Math.Round(thisChart.FXTrades(nextVal).S2, ChartSetting.DecimalPlaces)
                 S(3).NexVal = Math.Round(thisChart.FXTrades(nextVal).S3, ChartSetting.DecimalPlaces)
 
-                curDate = thisChart.FXTrades(nextVal).TradeDate
+                nextDate = thisChart.FXTrades(nextVal).TradeDate
 
-                datatouse = curval
-                Dim tdate As Date = thisChart.FXTrades(i).TradeDate.ToString
+                Dim tdate As Date = thisChart.FXTrades(i).TradeDate
 
                 ' Bars before StartDate are walked but not drawn or counted in the high/low; they
                 ' still feed the averages and seed the zigzag.
@@ -156,14 +152,14 @@ Partial Public Class Main
                     ' events can run while the chart is half built.
                     Application.DoEvents()
 
-                    If nextlow < thisChart.curTicker.LowestPoint Then
+                    If curLow < thisChart.curTicker.LowestPoint Then
 
-                        thisChart.curTicker.LowestPoint = nextlow
+                        thisChart.curTicker.LowestPoint = curLow
                         thisChart.curTicker.LowestDate = tdate
                     End If
 
-                    If nexthigh > thisChart.curTicker.HighestPoint Then
-                        thisChart.curTicker.HighestPoint = nexthigh
+                    If curHigh > thisChart.curTicker.HighestPoint Then
+                        thisChart.curTicker.HighestPoint = curHigh
                         thisChart.curTicker.Highestdate = tdate
                     End If
                 End If
@@ -171,20 +167,18 @@ Partial Public Class Main
                 STprogressbar.Value = CInt((count / ArrLast) * 100)
 
                 ClosePoint.Marker.Type = Marker.MarkerType.Circle
-                PrevLine.Color = ChartSetting.MA1.colour
-                PrevLine.Pen.Width = 1
-                NexLine.Color = ChartSetting.MA2.colour
-                NexLine.Pen.Width = 1
+                MA1Line.Color = ChartSetting.MA1.colour
+                MA1Line.Pen.Width = 1
+                MA2Line.Color = ChartSetting.MA2.colour
+                MA2Line.Pen.Width = 1
 
                 ' The averages receive every bar, including those not drawn.
-                If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(datatouse)
-                If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(datatouse)
+                If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(curval)
+                If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(curval)
 
-                ClosePoint.DataSource = New Double() {datatouse}
+                ClosePoint.DataSource = New Double() {curval}
 
                 ClosePoint.AbscissaData = New Date() {tdate}
-
-                Dim zigline As New LinePlot
 
                 For ii = 1 To 3
 
@@ -193,16 +187,16 @@ Partial Public Class Main
                     ' Each level is drawn as one segment from this bar's value to the next bar's
                     ' value.
                     R(ii).Line.DataSource = New Double() {R(ii).curVal, R(ii).NexVal}
-                    R(ii).Line.AbscissaData = New Date() {tdate, curDate}
+                    R(ii).Line.AbscissaData = New Date() {tdate, nextDate}
 
                     S(ii).Line = New LinePlot
                     S(ii).Line.DataSource = New Double() {S(ii).curVal, S(ii).NexVal}
-                    S(ii).Line.AbscissaData = New Date() {tdate, curDate}
+                    S(ii).Line.AbscissaData = New Date() {tdate, nextDate}
                 Next
 
                 PP.Line = New LinePlot
                 PP.Line.DataSource = New Double() {PP.curVal, PP.NexVal}
-                PP.Line.AbscissaData = New Date() {tdate, curDate}
+                PP.Line.AbscissaData = New Date() {tdate, nextDate}
 
                 If tdate >= thisChart.curTicker.StartDate Then
                     For ii = 1 To 3
@@ -239,9 +233,9 @@ Partial Public Class Main
                         MainLine.Pen.Color = ChartSetting.MainLineColor
 
                         ' Each bar adds its own segment from this close to the next close.
-                        MainLine.DataSource = New Double() {datatouse, nextclose}
+                        MainLine.DataSource = New Double() {curval, nextclose}
 
-                        MainLine.AbscissaData = New Date() {tdate, curDate}
+                        MainLine.AbscissaData = New Date() {tdate, nextDate}
 
 
                         If tdate >= thisChart.curTicker.StartDate Then Surface.Add(MainLine)
@@ -266,7 +260,7 @@ Partial Public Class Main
 
                         ' Candle width is the surface width shared among the bars, e.g. 800 pixels
                         ' over 400 bars gives 2. The 0.6 floor still rounds to 1 pixel.
-                        Dim mvalue As Double = CDbl(Surface.Width) / CDbl(ArrLast)
+                        Dim mvalue As Double = Surface.Width / ArrLast
                         If mvalue < 0.6 Then mvalue = 0.6
 
                         With mycandle
@@ -275,9 +269,9 @@ Partial Public Class Main
                             .Centered = True
                             .BearishColor = Drawing.Color.Red
                             .BullishColor = Drawing.Color.White
-                            .OpenData = New Double() {lastClose}
-                            .LowData = New Double() {nextlow}
-                            .HighData = New Double() {nexthigh}
+                            .OpenData = New Double() {curOpen}
+                            .LowData = New Double() {curLow}
+                            .HighData = New Double() {curHigh}
                             .CloseData = New Double() {curval}
                             .AbscissaData = New Date() {tdate}
 
@@ -298,14 +292,14 @@ Partial Public Class Main
                     ' every bar before StartDate, so the first drawn leg begins at the last bar
                     ' before StartDate.
                     If (Slope.Peak = 0 And Slope.Start = 0) Or tdate < thisChart.curTicker.StartDate Then
-                        Slope.Peak = datatouse
+                        Slope.Peak = curval
                         Slope.X1 = tdate
 
-                        Slope.Start = datatouse
+                        Slope.Start = curval
                         Slope.X2 = thisChart.FXTrades(nextVal).TradeDate
 
                         Slope.Peak = nextclose
-                        Slope.Uptrend = (nextclose >= datatouse)
+                        Slope.Uptrend = (nextclose >= curval)
 
                     Else
 
@@ -314,9 +308,9 @@ Partial Public Class Main
                         If i = ArrLast Then
 
                             If Slope.Uptrend Then
-                                Slope.Peak = nexthigh
+                                Slope.Peak = curHigh
                             Else
-                                Slope.Peak = nextlow
+                                Slope.Peak = curLow
                             End If
                             Slope.X2 = tdate
 
@@ -342,7 +336,7 @@ Partial Public Class Main
 
                                     Slope.Start = Slope.Peak     ' reset aZigZag Values
                                     ' The new down leg starts its search from this bar's low.
-                                    Slope.Peak = nextlow
+                                    Slope.Peak = curLow
                                     Slope.X1 = Slope.X2
 
                                     If tdate >= thisChart.curTicker.StartDate Then Surface.Add(MyZigline)
@@ -354,7 +348,7 @@ Partial Public Class Main
                             Else
                                 ' A higher value extends the current up leg, and its end moves to
                                 ' this bar.
-                                Slope.Peak = nexthigh
+                                Slope.Peak = curHigh
 
                                 MyZigline.DataSource = New Double() {Slope.Start, Slope.Peak}
                                 MyZigline.AbscissaData = New Date() {Slope.X1, Slope.X2}
@@ -377,7 +371,7 @@ Partial Public Class Main
 
                                     Slope.Start = Slope.Peak     ' reset aZigZag Values
                                     ' The new up leg starts its search from this bar's high.
-                                    Slope.Peak = nexthigh
+                                    Slope.Peak = curHigh
                                     Slope.X1 = Slope.X2
 
                                     If tdate >= thisChart.curTicker.StartDate Then Surface.Add(MyZigline)
@@ -389,7 +383,7 @@ Partial Public Class Main
                             Else
                                 ' A lower value extends the current down leg, and its end moves to
                                 ' this bar.
-                                Slope.Peak = nextlow
+                                Slope.Peak = curLow
 
                                 MyZigline.DataSource = New Double() {Slope.Start, Slope.Peak}
                                 MyZigline.AbscissaData = New Date() {Slope.X1, Slope.X2}
@@ -407,37 +401,31 @@ Partial Public Class Main
                 End If
 
                 If ChartSetting.MA1.isVisible And i > 0 Then
-                    PrevLine.DataSource = New Double() {ChartSetting.MA1.PrevPoint, ChartSetting.MA1.CurPoint}
-                    PrevLine.AbscissaData = New Date() {tdate, thisChart.FXTrades(nextVal).TradeDate}
+                    MA1Line.DataSource = New Double() {ChartSetting.MA1.PrevPoint, ChartSetting.MA1.CurPoint}
+                    MA1Line.AbscissaData = New Date() {tdate, thisChart.FXTrades(nextVal).TradeDate}
 
-                    If tdate >= thisChart.curTicker.StartDate Then Surface.Add(PrevLine)
+                    If tdate >= thisChart.curTicker.StartDate Then Surface.Add(MA1Line)
 
                 End If
 
                 If ChartSetting.MA2.isVisible And i > 0 Then
-                    NexLine.DataSource = New Double() {ChartSetting.MA2.PrevPoint, ChartSetting.MA2.CurPoint}
-                    NexLine.AbscissaData = New Date() {tdate, thisChart.FXTrades(nextVal).TradeDate}
-                    If tdate >= thisChart.curTicker.StartDate Then Surface.Add(NexLine)
+                    MA2Line.DataSource = New Double() {ChartSetting.MA2.PrevPoint, ChartSetting.MA2.CurPoint}
+                    MA2Line.AbscissaData = New Date() {tdate, thisChart.FXTrades(nextVal).TradeDate}
+                    If tdate >= thisChart.curTicker.StartDate Then Surface.Add(MA2Line)
 
                 End If
 
                 i += 1
 
-                PrevLine = Nothing
-                NexLine = Nothing
+                MA1Line = Nothing
+                MA2Line = Nothing
 
                 ' Progressive mode repaints after every bar, so the chart is seen building up.
                 If ChartSetting.Progressive Then Surface.Refresh()
 
-                nextopen = curval
             End While
-            datatouse = nextclose
-            If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(datatouse)
-            If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(datatouse)
-
-            Dim ClosingLine As New LinePlot
-
-            Dim ClosingPoint As New PointPlot
+            If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(nextclose)
+            If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(nextclose)
 
             ' Without High, the y range is padded by the full price range on both sides and
             ' clamped at zero. For example, low 1.10 and high 1.20 give an axis from 1.00 to 1.30.
@@ -446,7 +434,7 @@ Partial Public Class Main
                 Surface.YAxis1.WorldMax = thisChart.curTicker.HighestPoint
                 Dim dist As Double
                 dist = Surface.YAxis1.WorldMax - Surface.YAxis1.WorldMin
-                Surface.YAxis1.WorldMin = CDbl(IIf(Surface.YAxis1.WorldMin - dist < 0, 0, Surface.YAxis1.WorldMin - dist))
+                Surface.YAxis1.WorldMin = IIf(Surface.YAxis1.WorldMin - dist < 0, 0, Surface.YAxis1.WorldMin - dist)
                 Surface.YAxis1.WorldMax = (Surface.YAxis1.WorldMax + dist)
             Else
                 Surface.YAxis1.WorldMin = thisChart.curTicker.LowestPoint
@@ -454,7 +442,6 @@ Partial Public Class Main
 
             End If
 
-            Surface.YAxis2 = New Axis
             ' The right axis becomes the same object as the left, so both always show the same
             ' range.
             Surface.YAxis2 = Surface.YAxis1

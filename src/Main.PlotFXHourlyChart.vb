@@ -10,11 +10,10 @@ Partial Public Class Main
 
 #Region "Private methods"
 
-    Private Overloads Sub PlotFXHourlyChart()
+    Private Sub PlotFXHourlyChart()
         Try
-            Dim LastTrade As Double
+            Dim curClose As Double
             Dim xDate As Date
-            Dim tmp As Double
             Dim j As Integer
             Dim NextIndex As Integer
             Dim curOpen As Double
@@ -22,9 +21,6 @@ Partial Public Class Main
             Dim curLow As Double
             Dim n As Integer
             Dim nextClose As Double
-            Dim iVal As Double
-
-            iVal = -1
 
             'Plot axis and old chart end
             Dim xaxis As New NPlot.TradingDateTimeAxis
@@ -46,21 +42,21 @@ Partial Public Class Main
             Surface.XAxis1 = xaxis
             ' The low starts very large and the high at 0, so the first qualifying bar replaces
             ' both.
-            thisChart.curTicker.LowestPoint = 7.922816251426434 * 10 ^ 28
+            thisChart.curTicker.LowestPoint = Decimal.MaxValue
             thisChart.curTicker.HighestPoint = 0
             thisChart.curTicker.Duration = TickersBindingSource.Current("Range")
 
-            Dim zline As NPlot.LinePlot
+            Dim ExtentLine As NPlot.LinePlot
 
             ' This transparent line runs from the last close to EndDate, so the X axis stretches
             ' to EndDate even with no trades beyond the last one.
-            zline = New NPlot.LinePlot
-            With zline
+            ExtentLine = New NPlot.LinePlot
+            With ExtentLine
                 .Pen.Color = Color.Transparent
                 .DataSource = {thisChart.FXTrades(n).Close, thisChart.FXTrades(n).Close}
                 .AbscissaData = {thisChart.FXTrades(n).TradeDate.ToBinary, thisChart.curTicker.EndDate.ToBinary}
                 ChartMax = thisChart.curTicker.EndDate
-                Me.Surface.Add(zline)
+                Me.Surface.Add(ExtentLine)
             End With
 
             j = 1
@@ -69,13 +65,13 @@ Partial Public Class Main
             While j <= n
                 Dim MA1 As New NPlot.LinePlot
                 Dim MA2 As New NPlot.LinePlot
-                Dim PointPlot As New NPlot.PointPlot
+                Dim ClosePoint As New NPlot.PointPlot
 
                 'update progress bar
                 STprogressbar.Value = (i / n) * 100
                 i = i + 1
 
-                PointPlot.Marker.Type = NPlot.Marker.MarkerType.Diamond
+                ClosePoint.Marker.Type = NPlot.Marker.MarkerType.Diamond
                 MA1.Color = ChartSetting.MA1.colour
                 MA1.Pen.Width = 1
                 MA2.Color = ChartSetting.MA2.colour
@@ -91,9 +87,7 @@ Partial Public Class Main
                 curOpen = Math.Round(thisChart.FXTrades(j).Open, ChartSetting.DecimalPlaces)
                 curHigh = Math.Round(thisChart.FXTrades(j).High, ChartSetting.DecimalPlaces)
                 curLow = Math.Round(thisChart.FXTrades(j).Low, ChartSetting.DecimalPlaces)
-                LastTrade = Math.Round(thisChart.FXTrades(j).Close, ChartSetting.DecimalPlaces)
-                If iVal = -1 Then iVal = LastTrade
-                tmp = LastTrade
+                curClose = Math.Round(thisChart.FXTrades(j).Close, ChartSetting.DecimalPlaces)
 
                 ' The last bar pairs with itself instead of reading past the array.
                 If j < n Then
@@ -104,12 +98,11 @@ Partial Public Class Main
 
                 nextClose = Math.Round(thisChart.FXTrades(NextIndex).Close, ChartSetting.DecimalPlaces)
 
-                Dim lvi As New ListViewItem
                 'MA1
-                If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(tmp)
+                If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(curClose)
 
                 'MA2
-                If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(tmp)
+                If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(curClose)
 
 
                 ' Only bars on or after StartDate set the low and high used to scale the axis. If
@@ -129,31 +122,31 @@ Partial Public Class Main
                     End If
                 End If
 
-                PointPlot.DataSource = {tmp}
-                PointPlot.AbscissaData = {xDate.ToBinary}
+                ClosePoint.DataSource = {curClose}
+                ClosePoint.AbscissaData = {xDate.ToBinary}
                 Select Case ChartSetting.Style
                     Case ChartStyle.Line, ChartStyle.PricePoints
-                        Dim zigzag As New LinePlot
+                        Dim MainLine As New LinePlot
 
-                        zigzag.Pen.Color = ChartSetting.MainLineColor
-                        zigzag.DataSource = {tmp, nextClose}
+                        MainLine.Pen.Color = ChartSetting.MainLineColor
+                        MainLine.DataSource = {curClose, nextClose}
                         ' The first bar's segment collapses to a single point.
                         If j = 1 Then
-                            zigzag.AbscissaData = {xDate.ToBinary, xDate.ToBinary}
+                            MainLine.AbscissaData = {xDate.ToBinary, xDate.ToBinary}
                         Else
-                            zigzag.AbscissaData = {xDate.ToBinary, thisChart.FXTrades(NextIndex).TradeDate.ToBinary}
+                            MainLine.AbscissaData = {xDate.ToBinary, thisChart.FXTrades(NextIndex).TradeDate.ToBinary}
                         End If
-                        If xDate >= thisChart.curTicker.StartDate Then Surface.Add(zigzag)
+                        If xDate >= thisChart.curTicker.StartDate Then Surface.Add(MainLine)
                         If ChartSetting.Style = ChartStyle.PricePoints Then
-                            zigzag.Pen.Width = 1
+                            MainLine.Pen.Width = 1
 
-                            If xDate >= thisChart.curTicker.StartDate Then Surface.Add(PointPlot)
+                            If xDate >= thisChart.curTicker.StartDate Then Surface.Add(ClosePoint)
                         Else
-                            zigzag.Pen.Width = 2
+                            MainLine.Pen.Width = 2
                         End If
-                        zigzag = Nothing
+                        MainLine = Nothing
                     Case ChartStyle.JustPricePoints
-                        If xDate >= thisChart.curTicker.StartDate Then Surface.Add(PointPlot)
+                        If xDate >= thisChart.curTicker.StartDate Then Surface.Add(ClosePoint)
                     Case ChartStyle.CandleSticks
                         Dim candleData As New NPlot.CandlePlot
                         ' For example, 600 pixels, 200 bars and a factor of 1.5 give 2. The width
@@ -168,7 +161,7 @@ Partial Public Class Main
                             .OpenData = {curOpen}
                             .LowData = {curLow}
                             .HighData = {curHigh}
-                            .CloseData = {LastTrade}
+                            .CloseData = {curClose}
                             .AbscissaData = {xDate.ToBinary}
                             If xDate >= thisChart.curTicker.StartDate Then Surface.Add(candleData)
                         End With
@@ -185,13 +178,13 @@ Partial Public Class Main
                     ' visible bar. Peak is then overwritten with the next close, and Uptrend
                     ' follows the direction toward that close.
                     If (Slope.Peak = 0 And Slope.Start = 0) Or xDate < thisChart.curTicker.StartDate Then
-                        Slope.Peak = LastTrade
+                        Slope.Peak = curClose
                         Slope.X1 = xDate
-                        Slope.Start = LastTrade
+                        Slope.Start = curClose
                         Slope.X2 = thisChart.FXTrades(NextIndex).TradeDate
 
                         Slope.Peak = nextClose
-                        Slope.Uptrend = nextClose >= LastTrade
+                        Slope.Uptrend = nextClose >= curClose
                     Else
                         If j = n Then
                             If Slope.Uptrend Then
@@ -204,12 +197,12 @@ Partial Public Class Main
                             aZigZag.AbscissaData = {Slope.X1.ToBinary, Slope.X2.ToBinary}
                         End If
                         If Slope.Uptrend Then
-                            If LastTrade < Slope.Peak Then
+                            If curClose < Slope.Peak Then
                                 ' A leg ends once the close retreats from Peak by more than ZigZag
                                 ' percent of Peak. For example, ZigZag 5 and Peak 1.2000 give a
                                 ' threshold of 0.06, so a close at 1.1300 (0.07 away) reverses. On
                                 ' the last bar the reversal is forced so the final leg is drawn.
-                                If (Math.Abs(LastTrade - Slope.Peak) > (Slope.Peak * (ChartSetting.ZigZag / 100))) Or j = n Then
+                                If (Math.Abs(curClose - Slope.Peak) > (Slope.Peak * (ChartSetting.ZigZag / 100))) Or j = n Then
                                     Slope.Uptrend = False
                                     aZigZag.DataSource = {Slope.Start, Slope.Peak}
                                     aZigZag.AbscissaData = {Slope.X1.ToBinary, Slope.X2.ToBinary}
@@ -231,8 +224,8 @@ Partial Public Class Main
                                 Slope.X2 = xDate
                             End If
                         Else
-                            If LastTrade > Slope.Peak Then
-                                If (Math.Abs(LastTrade - Slope.Peak) > (Slope.Peak * (ChartSetting.ZigZag / 100))) Or j = n Then
+                            If curClose > Slope.Peak Then
+                                If (Math.Abs(curClose - Slope.Peak) > (Slope.Peak * (ChartSetting.ZigZag / 100))) Or j = n Then
                                     Slope.Uptrend = True
                                     aZigZag.DataSource = {Slope.Start, Slope.Peak}
                                     aZigZag.AbscissaData = {Slope.X1.ToBinary, Slope.X2.ToBinary}
@@ -268,17 +261,11 @@ Partial Public Class Main
                 MA1 = Nothing
                 MA2 = Nothing
                 If ChartSetting.Progressive Then Me.Surface.Refresh()
-                iVal = LastTrade
             End While
             ' After the loop nextClose holds the final bar's close, so each average is fed that
             ' close once more.
-            tmp = nextClose
-
-            If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(tmp)
-            If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(tmp)
-
-            Dim line As New NPlot.LinePlot
-            Dim LastTradePoint As New NPlot.PointPlot
+            If ChartSetting.MA1.isVisible Then ChartSetting.MA1.CalculateMA(nextClose)
+            If ChartSetting.MA2.isVisible Then ChartSetting.MA2.CalculateMA(nextClose)
 
             If Not ChartSetting.High Then
                 ' The range is padded by 20% of each extreme. For example, a low of 1.1000 and a
@@ -290,7 +277,6 @@ Partial Public Class Main
                 Surface.YAxis1.WorldMax = thisChart.curTicker.HighestPoint
             End If
 
-            Me.Surface.YAxis2 = New NPlot.Axis
             ' The right axis becomes the same object as the left one, so both sides show one
             ' scale.
             Me.Surface.YAxis2 = Me.Surface.YAxis1
