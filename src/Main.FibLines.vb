@@ -22,15 +22,15 @@ Partial Public Class Main
 
             ' GetLoc works in pixels and gives the point at this fraction along the drawn line.
             ' Only its X is used, as the start time of the level line.
-            p = GetLoc(Trend.LineStart, Trend.LineEnd, 0.786)
+            p = GetLoc(Trend.LineStart, Trend.LineEnd, FibRatios(0))
             Trend.FibLines(0) = New NPlot.LinePlot()
             Trend.FibLines(0).Pen.Color = Trend.TrendLine.Color
             ' Both Y values are the same price, so the level is a horizontal line running from
             ' that time to ChartMax.
-            Trend.FibLines(0).DataSource = {GetLocation(t1, t2, 0.786), GetLocation(t1, t2, 0.786)}
+            Trend.FibLines(0).DataSource = {GetLocation(t1, t2, FibRatios(0)), GetLocation(t1, t2, FibRatios(0))}
             ' X world values are date binary encodings, so the value is rounded to a whole number
             ' before Date.FromBinary turns it back into a date.
-            Trend.FibLines(0).AbscissaData = {CDate(Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False)))) _
+            Trend.FibLines(0).AbscissaData = {Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False))) _
                                              , ChartMax}
 
             ' Both trends' labels are recoloured on every call, since either trend line may have
@@ -55,11 +55,11 @@ Partial Public Class Main
 
             Surface.Add(Trend.FibLines(0))
 
-            p = GetLoc(Trend.LineStart, Trend.LineEnd, 0.618)
+            p = GetLoc(Trend.LineStart, Trend.LineEnd, FibRatios(1))
             Trend.FibLines(1) = New NPlot.LinePlot()
             Trend.FibLines(1).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(1).DataSource = {GetLocation(t1, t2, 0.618), GetLocation(t1, t2, 0.618)}
-            Trend.FibLines(1).AbscissaData = {CDate(Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False)))) _
+            Trend.FibLines(1).DataSource = {GetLocation(t1, t2, FibRatios(1)), GetLocation(t1, t2, FibRatios(1))}
+            Trend.FibLines(1).AbscissaData = {Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False))) _
                                              , ChartMax}
 
             STFib1618.BackColor = Color.White
@@ -78,11 +78,11 @@ Partial Public Class Main
 
             Surface.Add(Trend.FibLines(1))
 
-            p = GetLoc(Trend.LineStart, Trend.LineEnd, 0.5)
+            p = GetLoc(Trend.LineStart, Trend.LineEnd, FibRatios(2))
             Trend.FibLines(2) = New NPlot.LinePlot()
             Trend.FibLines(2).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(2).DataSource = {GetLocation(t1, t2, 0.5), GetLocation(t1, t2, 0.5)}
-            Trend.FibLines(2).AbscissaData = {CDate(Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False)))) _
+            Trend.FibLines(2).DataSource = {GetLocation(t1, t2, FibRatios(2)), GetLocation(t1, t2, FibRatios(2))}
+            Trend.FibLines(2).AbscissaData = {Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False))) _
                                              , ChartMax}
 
             STFib250.BackColor = Color.White
@@ -101,11 +101,11 @@ Partial Public Class Main
 
             Surface.Add(Trend.FibLines(2))
 
-            p = GetLoc(Trend.LineStart, Trend.LineEnd, 0.382)
+            p = GetLoc(Trend.LineStart, Trend.LineEnd, FibRatios(3))
             Trend.FibLines(3) = New NPlot.LinePlot()
             Trend.FibLines(3).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(3).DataSource = {GetLocation(t1, t2, 0.382), GetLocation(t1, t2, 0.382)}
-            Trend.FibLines(3).AbscissaData = {CDate(Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False)))) _
+            Trend.FibLines(3).DataSource = {GetLocation(t1, t2, FibRatios(3)), GetLocation(t1, t2, FibRatios(3))}
+            Trend.FibLines(3).AbscissaData = {Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False))) _
                                              , ChartMax}
 
             STFib2382.BackColor = Color.White
@@ -124,11 +124,11 @@ Partial Public Class Main
 
             Surface.Add(Trend.FibLines(3))
 
-            p = GetLoc(Trend.LineStart, Trend.LineEnd, 0.236)
+            p = GetLoc(Trend.LineStart, Trend.LineEnd, FibRatios(4))
             Trend.FibLines(4) = New NPlot.LinePlot()
             Trend.FibLines(4).Pen.Color = Trend.TrendLine.Color
-            Trend.FibLines(4).DataSource = {GetLocation(t1, t2, 0.236), GetLocation(t1, t2, 0.236)}
-            Trend.FibLines(4).AbscissaData = {CDate(Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False)))) _
+            Trend.FibLines(4).DataSource = {GetLocation(t1, t2, FibRatios(4)), GetLocation(t1, t2, FibRatios(4))}
+            Trend.FibLines(4).AbscissaData = {Date.FromBinary(System.Math.Round(Surface.PhysicalXAxis1Cache.PhysicalToWorld(p, False))) _
                                              , ChartMax}
 
             STFib2236.BackColor = Color.White

@@ -8,8 +8,6 @@ Imports System.Net.Mail
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private d As Double
-
     Private Sub ReadChartData(ByVal FromFolder As String)
         Try
             Dim dbConnect As System.Data.Odbc.OdbcConnection

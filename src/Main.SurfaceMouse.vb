@@ -14,7 +14,7 @@ Partial Public Class Main
     Private HG As NPlot.Windows.PlotSurface2D.Interactions.HorizontalGuideline
     Private DateRangeSelect As Boolean
     Private DateRangeStart, DateRangeEnd As Date
-    Private c As Graphics
+    Private RangeGraphics As Graphics
 
 #Region "Surface Controls Handlers"
 
@@ -25,8 +25,7 @@ Partial Public Class Main
             ' below needs them.
             If Surface.PhysicalXAxis1Cache Is Nothing Then Exit Sub
 
-            Dim clickLoc As New Point
-            clickLoc = e.Location
+            Dim clickLoc As Point = e.Location
             ' In date-range mode a press only marks the start of the drag; MouseMove does the
             ' rest.
             If DateRangeSelect Then
@@ -55,7 +54,6 @@ Partial Public Class Main
                     Surface.RemoveInteraction(VG)
                     Surface.RemoveInteraction(HG)
 
-                    clickLoc = e.Location
                     ' Rounded to the chart's decimal places so the stored projection price matches
                     ' the displayed precision.
                     Dim clickValue As Double = Surface.PhysicalYAxis1Cache.PhysicalToWorld(clickLoc, False)
@@ -108,7 +106,6 @@ Partial Public Class Main
                     Surface.RemoveInteraction(VG)
                     Surface.RemoveInteraction(HG)
 
-                    clickLoc = e.Location
                     Dim clickValue As Double = Surface.PhysicalYAxis1Cache.PhysicalToWorld(clickLoc, False)
                     clickValue = Math.Round(clickValue, ChartSetting.DecimalPlaces)
 
@@ -159,7 +156,7 @@ Partial Public Class Main
                 If DateRangeSelect Then
                     Dim clickLoc As Point = e.Location
                     Dim curBrush As SolidBrush = New SolidBrush(Color.FromArgb(98, 35, 55, 155))
-                    c = Surface.CreateGraphics
+                    RangeGraphics = Surface.CreateGraphics
                     DateRangeEnd = CDate(GetDate(Surface, clickLoc))
                     ' DateDiff counts day boundaries crossed, so the switch fires only once the
                     ' drag spans 11 or more of them; the selection mode and XStart are cleared
@@ -175,19 +172,19 @@ Partial Public Class Main
                     ' Paints only the strip between the previous and current X with a translucent
                     ' brush (alpha 98 of 255); XStart then advances, so strips pile up on screen
                     ' until the next Refresh.
-                    c.FillRectangle(curBrush, CInt(XStart), Surface.PhysicalYAxis1Cache.PhysicalMin.Y, CInt(clickLoc.X - XStart), Surface.PhysicalYAxis1Cache.PhysicalLength)
-                    c.Dispose()
+                    RangeGraphics.FillRectangle(curBrush, CInt(XStart), Surface.PhysicalYAxis1Cache.PhysicalMin.Y, CInt(clickLoc.X - XStart), Surface.PhysicalYAxis1Cache.PhysicalLength)
+                    RangeGraphics.Dispose()
                     curBrush.Dispose()
                     XStart = clickLoc.X
                 Else
                     Select Case ChartSetting.DrawingTool
-                        Case 1
+                        Case DrawingTools.Line
                             DrawLine()
-                        Case 2
+                        Case DrawingTools.Trend1
                             ' Pen width follows the thickness setting: 2 when thick, otherwise 1.
                             Trend1.TrendLine.Pen = New Pen(Trend1.TrendLine.Color, CSng(IIf(ChartSetting.Trend1LineThick, 2, 1)))
                             DrawTrendLine(Trend1.TrendLine)
-                        Case 3
+                        Case DrawingTools.Trend2
                             Trend2.TrendLine.Pen.Width = CSng(IIf(ChartSetting.Trend2LineThick, 2, 1))
                             DrawTrendLine(Trend2.TrendLine)
                     End Select
@@ -225,20 +222,20 @@ Partial Public Class Main
 #Region "Line Functions"
 
     ''' <summary>
-    ''' Late-bound on Object, so member names are resolved at run time; the trend's Fibonacci lines
-    ''' are cleared before it is restarted.
+    ''' Starts a new line for the trend at the pressed point; the trend's Fibonacci lines are
+    ''' cleared first.
     ''' </summary>
-    Sub StartTrendLine(ByRef curTrend As Object, ByRef e As Object)
+    Sub StartTrendLine(ByVal curTrend As aTrend, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
-            ClearFibs(CType(curTrend, aTrend))
-            pStart = CType(e.location, Point)
+            ClearFibs(curTrend)
+            pStart = e.Location
             XStart = pStart.X
-            curTrend.trendline = New NPlot.LinePlot
+            curTrend.TrendLine = New NPlot.LinePlot
             curTrend.TrendLine.Pen.Width = 2
             curTrend.TrendLine.Color = TSbtnLineColor.BackColor
-            curTrend.linestart = pStart
-            curTrend.StartingDate() = GetDate(Surface, CType(e.location, Point))
-            curTrend.StartingPrice() = GetPrice(Surface, CType(e.location, Point))
+            curTrend.LineStart = pStart
+            curTrend.StartingDate = GetDate(Surface, e.Location)
+            curTrend.StartingPrice = GetPrice(Surface, e.Location)
         Catch ex As Exception
             ReportError("Main StartTrendLine", ex)
         End Try

@@ -6,8 +6,6 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     Dim Clusters() As NPlot.PointPlot ' collection for the data points
-    Private storedValue1 As Double
-    Private storedValue2 As Double
 
 #Region " Properties "
 
