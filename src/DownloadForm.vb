@@ -10,10 +10,10 @@ Public Class DownloadForm
     ''' </summary>
     Public Shared Function InternetConnection() As Boolean
         Try
-            Dim objGoogleRequest As HttpWebRequest = WebRequest.Create("http://www.yahoo.com")
-            Dim objGoogleResponse As HttpWebResponse = objGoogleRequest.GetResponse()
-            objGoogleRequest.Abort()
-            If objGoogleResponse.StatusCode = System.Net.HttpStatusCode.OK Then
+            Dim request As HttpWebRequest = WebRequest.Create("http://www.yahoo.com")
+            Dim response As HttpWebResponse = request.GetResponse()
+            request.Abort()
+            If response.StatusCode = System.Net.HttpStatusCode.OK Then
                 Return True
             End If
         Catch ex As Exception
@@ -35,16 +35,16 @@ Public Class DownloadForm
 
     End Sub
 
-    Private Sub TrialForm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        'Listing 8.8 Create an Instance of LinearGradientBrush
+    Private Sub DownloadForm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        ' Create an Instance of LinearGradientBrush
 
         Dim rect As Rectangle = New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
 
-        'Listing 8.9 Specify the diagonal orientation
+        ' Specify the diagonal orientation
 
         Dim lgb As New LinearGradientBrush(rect, Color.GhostWhite, Color.LightCyan, LinearGradientMode.BackwardDiagonal)
 
-        'Listing 8.10 Fill the rectangle with the gradient
+        ' Fill the rectangle with the gradient
 
         e.Graphics.FillRectangle(lgb, rect)
         lgb.Dispose()
@@ -181,7 +181,7 @@ Public Class DownloadForm
                 Return False
             End If
             Dim WC As New WebClient
-            Dim q As String
+            Dim url As String
             Dim sDesc As String
             Dim dEndDate As Date
 
@@ -197,18 +197,18 @@ Public Class DownloadForm
             Dim monthNow As String = Format(Month(Now) - 1, "00")
 
 
-            q = "http://ichart.finance.yahoo.com/table.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&a=" & sMonth & "&b=1&c=" & Year(dEndDate) & "&d=" & monthNow & "&e=" & dayNow & "&f=" & Year(Now) & "&g=d&ignore=.csv"
+            url = "http://ichart.finance.yahoo.com/table.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&a=" & sMonth & "&b=1&c=" & Year(dEndDate) & "&d=" & monthNow & "&e=" & dayNow & "&f=" & Year(Now) & "&g=d&ignore=.csv"
 
             ' Both files sit in TickerFolder and are named from the symbol, so ABC gives "ABC.csv"
             ' and "ABC1.csv".
             sFile = TickerFolder & "\" & thisChart.curTicker.Symbol & ".csv"
-            WC.DownloadFile(q, sFile)
+            WC.DownloadFile(url, sFile)
 
             ' The quote file holds one line. The code reads its fields by position: 1 last trade,
             ' 2 date, 3 time, 4 change, 5 open, 6 high, 7 low, 8 volume.
-            q = "http://finance.yahoo.com/d/quotes.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&f=sl1d1t1c1ohgv&e=.csv"
+            url = "http://finance.yahoo.com/d/quotes.csv?s=" & HttpUtility.UrlEncode(thisChart.curTicker.Symbol) & "&f=sl1d1t1c1ohgv&e=.csv"
             sFile2 = TickerFolder & "\" & thisChart.curTicker.Symbol & "1.csv"
-            WC.DownloadFile(q, sFile2)
+            WC.DownloadFile(url, sFile2)
 
             WC.Dispose()
 
@@ -404,33 +404,33 @@ Public Class DownloadForm
             sr1 = New StreamReader(sFile)
             ' The first line is the column header and is discarded.
             line = sr1.ReadLine()
-            Dim valor
+            Dim fields
             Do While Not sr1.EndOfStream
                 line = sr1.ReadLine()
                 ' History columns by position are Date, Open, High, Low, Close, Volume and
                 ' AdjClose. Volume is stored without a separator swap.
-                valor = Split(line, ",")
+                fields = Split(line, ",")
                 With HistoryBindingSource
                     .AddNew()
                     .Current("TickerID") = TickersBindingSource.Current("RecID")
-                    .Current("Date") = valor(0)
-                    valor(1) = Replace(valor(1), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
-                    .Current("Open") = valor(1)
+                    .Current("Date") = fields(0)
+                    fields(1) = Replace(fields(1), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
+                    .Current("Open") = fields(1)
 
-                    valor(2) = Replace(valor(2), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
-                    .Current("High") = valor(2)
+                    fields(2) = Replace(fields(2), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
+                    .Current("High") = fields(2)
 
 
-                    valor(3) = Replace(valor(3), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
-                    .Current("Low") = valor(3)
+                    fields(3) = Replace(fields(3), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
+                    .Current("Low") = fields(3)
 
-                    valor(4) = Replace(valor(4), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
-                    .Current("Close") = valor(4)
+                    fields(4) = Replace(fields(4), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
+                    .Current("Close") = fields(4)
 
-                    .Current("Volume") = valor(5)
+                    .Current("Volume") = fields(5)
 
-                    valor(6) = Replace(valor(6), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
-                    .Current("AdjClose") = valor(6)
+                    fields(6) = Replace(fields(6), ".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator)
+                    .Current("AdjClose") = fields(6)
                 End With
             Loop
             With TickersBindingSource
@@ -501,7 +501,7 @@ Public Class DownloadForm
         PerformDownload()
     End Sub
 
-    Private Sub btnCancelDownload_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelDownload.Click
+    Private Sub btnCancelDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelDownload.Click
         Me.Dispose(True)
         Me.Close()
     End Sub
