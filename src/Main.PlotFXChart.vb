@@ -260,12 +260,12 @@ Partial Public Class Main
 
                         ' Candle width is the surface width shared among the bars, e.g. 800 pixels
                         ' over 400 bars gives 2. The 0.6 floor still rounds to 1 pixel.
-                        Dim mvalue As Double = Surface.Width / ArrLast
-                        If mvalue < 0.6 Then mvalue = 0.6
+                        Dim candleWidth As Double = Surface.Width / ArrLast
+                        If candleWidth < 0.6 Then candleWidth = 0.6
 
                         With mycandle
 
-                            .StickWidth = CInt(mvalue)
+                            .StickWidth = CInt(candleWidth)
                             .Centered = True
                             .BearishColor = Drawing.Color.Red
                             .BullishColor = Drawing.Color.White

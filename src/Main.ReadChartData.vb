@@ -13,13 +13,13 @@ Partial Public Class Main
             Dim dbConnect As System.Data.Odbc.OdbcConnection
             Dim dQuery As System.Data.Odbc.OdbcDataAdapter
             Dim ConnectString As String
-            Dim thisQuery As String
+            Dim csvFile As String
 
-            thisQuery = thisChart.curTicker.Symbol & ".csv"
+            csvFile = thisChart.curTicker.Symbol & ".csv"
             ConnectString = "Driver={Microsoft Text Driver (*.txt; *.csv)};" & _
                 "Dbq=" & FromFolder & ";"
             dbConnect = New Odbc.OdbcConnection(ConnectString)
-            dQuery = New System.Data.Odbc.OdbcDataAdapter(("select * from [" & thisQuery & "]"), dbConnect)
+            dQuery = New System.Data.Odbc.OdbcDataAdapter(("select * from [" & csvFile & "]"), dbConnect)
 
             ' Fill adds to rows already in dtemp, so it is cleared first.
             dtemp.Clear()
@@ -28,7 +28,7 @@ Partial Public Class Main
             ' index -1, which throws and goes to ReportError.
             thisChart.curTicker.StartDate = DateAdd(DateInterval.Month, 2, dtemp.Rows(dtemp.Rows.Count - 1).Item("Date"))
             dtemp.Clear()
-            dQuery = New System.Data.Odbc.OdbcDataAdapter(("Select * from [" & thisQuery & "]"), dbConnect)
+            dQuery = New System.Data.Odbc.OdbcDataAdapter(("Select * from [" & csvFile & "]"), dbConnect)
             dQuery.Fill(dtemp)
             dQuery.Dispose()
         Catch ex As System.Exception
