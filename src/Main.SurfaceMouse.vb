@@ -14,7 +14,6 @@ Partial Public Class Main
     Private HG As NPlot.Windows.PlotSurface2D.Interactions.HorizontalGuideline
     Private DateRangeSelect As Boolean
     Private DateRangeStart, DateRangeEnd As Date
-    Private RangeGraphics As Graphics
 
 #Region "Surface Controls Handlers"
 
@@ -156,7 +155,6 @@ Partial Public Class Main
                 If DateRangeSelect Then
                     Dim clickLoc As Point = e.Location
                     Dim curBrush As SolidBrush = New SolidBrush(Color.FromArgb(98, 35, 55, 155))
-                    RangeGraphics = Surface.CreateGraphics
                     DateRangeEnd = CDate(GetDate(Surface, clickLoc))
                     ' DateDiff counts day boundaries crossed, so the switch fires only once the
                     ' drag spans 11 or more of them; the selection mode and XStart are cleared
@@ -172,8 +170,9 @@ Partial Public Class Main
                     ' Paints only the strip between the previous and current X with a translucent
                     ' brush (alpha 98 of 255); XStart then advances, so strips pile up on screen
                     ' until the next Refresh.
-                    RangeGraphics.FillRectangle(curBrush, CInt(XStart), Surface.PhysicalYAxis1Cache.PhysicalMin.Y, CInt(clickLoc.X - XStart), Surface.PhysicalYAxis1Cache.PhysicalLength)
-                    RangeGraphics.Dispose()
+                    Dim rangeGraphics As Graphics = Surface.CreateGraphics
+                    rangeGraphics.FillRectangle(curBrush, CInt(XStart), Surface.PhysicalYAxis1Cache.PhysicalMin.Y, CInt(clickLoc.X - XStart), Surface.PhysicalYAxis1Cache.PhysicalLength)
+                    rangeGraphics.Dispose()
                     curBrush.Dispose()
                     XStart = clickLoc.X
                 Else
