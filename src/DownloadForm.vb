@@ -5,22 +5,6 @@ Imports System.Net
 Public Class DownloadForm
 
     ''' <summary>
-    ''' Returns True only for an OK response. An exception, or any other status, falls through to
-    ''' the function's default of False.
-    ''' </summary>
-    Public Shared Function InternetConnection() As Boolean
-        Try
-            Dim request As HttpWebRequest = WebRequest.Create("http://www.yahoo.com")
-            Dim response As HttpWebResponse = request.GetResponse()
-            request.Abort()
-            If response.StatusCode = System.Net.HttpStatusCode.OK Then
-                Return True
-            End If
-        Catch ex As Exception
-            Return False
-        End Try
-    End Function
-    ''' <summary>
     ''' Any failure loading the three tables closes the dialog and is reported.
     ''' </summary>
     Private Sub DownloadForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -176,7 +160,7 @@ Public Class DownloadForm
         Dim sFile, sFile2 As String
         Dim sr1, sr2 As StreamReader
         Try
-            If InternetConnection() = False Then
+            If TransmissionForm.InternetConnection() = False Then
                 MsgBox("You are not connected to the internet", MsgBoxStyle.Information, "No Internet Connection Detected")
                 Return False
             End If
